@@ -155,11 +155,14 @@ Public Class ProjectCodePicker
             Next
         End If
 
+        ' The check boxes follow Selects without going back through SelectItem.
+        refreshing = True
         For Each item In ListView1.Items
 
             item.Checked = If(Selects.ContainsKey(item.Text), Selects(item.Text), False)
 
         Next
+        refreshing = False
         Me.TextBox1.Text = String.Join(";", Me.Selects.Where(Function(pair) pair.Value).Select(Function(pair) pair.Key))
     End Sub
 

@@ -19,4 +19,7 @@ Public Class DCIPConnect
             Return Props("token")
         End Get
     End Property
+    Friend Sub New(ByRef node As Xml.XmlNode)
+        MyBase.New(node, Nothing)
+    End Sub
 End Class

@@ -41,6 +41,8 @@ Public Class RDAccess
         Subscription = 20           'Subscription
         PublishDocument = 21        'PublishDocument
         DeleteOwn = 22
+        View = Read                 'the right to open a document
+        Check_out = Write           'the right to check a document out
     End Enum
 
 

@@ -207,4 +207,7 @@ Public Class RDAuditLog
         DeleteMobileControl
     End Enum
 
+    Friend Sub New(ByRef node As Xml.XmlNode, ByRef parent As RDXmlObject)
+        MyBase.New(node, parent)
+    End Sub
 End Class

@@ -57,4 +57,7 @@ Public Class RDComment
         End Get
     End Property
 
+    Friend Sub New(ByRef node As Xml.XmlNode, ByRef parent As RDXmlObject)
+        MyBase.New(node, parent)
+    End Sub
 End Class

@@ -26,4 +26,9 @@ Public Class RDDetailItem
         Props("Field" & fieldId) = val
     End Sub
 
+    Friend Sub New(ByRef srv As RDServer, ByRef node As Xml.XmlNode, ByRef controller As RDDetailFieldController)
+        MyBase.New(node, Nothing)
+        _srv = srv
+        _pc = controller
+    End Sub
 End Class

@@ -397,6 +397,62 @@ Partial Public Class RDDocument
         End If
 
     End Sub
+    ''' <summary>
+    ''' A document that has no node yet does not exist on the server.
+    ''' </summary>
+    Public ReadOnly Property IsNew() As Boolean
+        Get
+            Return Node Is Nothing
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Sends the whole content in one call: a new document is created in its parent folder, on its
+    ''' inbox task or as a mail; an existing one gets a new version. The preview goes along when
+    ''' PreviewFilePath exists. The server's reply becomes this document's node.
+    ''' </summary>
+    Public Sub Update(ByVal content() As Byte)
+        Dim props As XmlNode = toUpdateNode()
+        Dim preview() As Byte = Nothing
+        If IO.File.Exists(PreviewFilePath) Then
+            preview = IO.File.ReadAllBytes(PreviewFilePath)
+        End If
+        Dim mailProp As XmlNode = Nothing
+        If Not String.IsNullOrEmpty(MailCode) Then
+            mailProp = GlobalConstant.DictionaryToXml(GetMailDic()).FirstChild
+        End If
+        Dim docs As WSDocuments.Documents = _srv.DocumentsObj
+        Dim n As XmlNode
+        If Not IsNew Then
+            If mailProp IsNot Nothing Then
+                n = docs.UpdateMail(CLng(Id), Name, Desc, props, content, mailProp)
+            ElseIf preview IsNot Nothing Then
+                n = docs.UpdateDocumentWithPreview(CLng(Id), Name, Desc, props, content, preview)
+            Else
+                n = docs.UpdateDocument(CLng(Id), Name, Desc, props, content)
+            End If
+        ElseIf Inbox IsNot Nothing Then
+            If preview Is Nothing Then
+                n = docs.CreateTaskAttachment(Inbox.WiId, Name, Desc, Inbox.WitrId, props, content)
+            Else
+                n = docs.CreateTaskAttachmentWithPreview(Inbox.WiId, Name, Desc, Inbox.WitrId, props, content, preview)
+            End If
+        ElseIf mailProp IsNot Nothing Then
+            If _isDelegate Then
+                n = docs.CreateEmailDelegate(CLng(ParentId), Name, Desc, mailProp, props, content)
+            Else
+                n = docs.CreateEmailV2(CLng(ParentId), Name, Desc, mailProp, props, content)
+            End If
+        ElseIf preview IsNot Nothing Then
+            n = docs.CreateDocumentWithPreview(CLng(ParentId), Name, Desc, props, content, preview)
+        ElseIf Not _isCreateLink Then
+            n = docs.CreateDocumentWithOutLink(CLng(ParentId), Name, Desc, props, content)
+        Else
+            n = docs.CreateDocument(CLng(ParentId), Name, Desc, props, content)
+        End If
+        reload(_srv.HandleResult(n))
+    End Sub
+
     Private Sub UploadInternal(ByVal filePath As String, ByVal p As RDServer.UploadFileProgress, ByVal c As RDServer.UploadFileComplete)
         Dim fs As New IO.FileStream(filePath, IO.FileMode.Open, IO.FileAccess.Read)
         ' Large files go through the chunked helper only when MailCode is empty; a document with a

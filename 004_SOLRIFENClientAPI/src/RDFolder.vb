@@ -409,4 +409,7 @@ Partial Public Class RDFolder
 		Return _srv.UserRolesObj.BlockShare(shid)
 
 	End Function
+	Public Sub New(ByRef srv As RDServer, ByRef node As XmlNode, ByRef parent As RDObject)
+		MyBase.New(srv, node, parent)
+	End Sub
 End Class

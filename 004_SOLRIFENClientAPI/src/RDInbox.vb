@@ -265,4 +265,8 @@ Public Class RDInbox
         Return doc
     End Function
 
+    Friend Sub New(ByRef srv As RDServer, ByRef node As System.Xml.XmlNode)
+        MyBase.New(node, Nothing)
+        _srv = srv
+    End Sub
 End Class

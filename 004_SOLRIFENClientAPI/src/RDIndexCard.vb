@@ -53,4 +53,15 @@ Public Class RDIndexCard
 		End Get
 	End Property
 
+	''' <summary>
+	''' The index fields are the child elements of the card's node.
+	''' </summary>
+	Friend Sub New(ByRef srv As RDServer, ByRef node As Xml.XmlNode)
+		MyBase.New(node, Nothing)
+		_srv = srv
+		_indexFieldList = New List(Of RDIndexField)
+		For Each f As Xml.XmlNode In node.ChildNodes
+			_indexFieldList.Add(New RDIndexField(srv, f, Me))
+		Next
+	End Sub
 End Class

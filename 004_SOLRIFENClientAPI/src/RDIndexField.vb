@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Index field of an index card. Its values are read from and written to the node's attributes
-''' through get_Props and set_Props.
+''' through the Props property.
 ''' </summary>
-<Runtime.InteropServices.Guid("E4DBFD9C-3BEC-458c-95BE-4B46DB8F2A6E"), ComClass(RDIndexField.ClassId, RDIndexField.InterfaceId, RDIndexField.EventsId)> _
+<ComClass(RDIndexField.ClassId, RDIndexField.InterfaceId, RDIndexField.EventsId)> _
 Public Class RDIndexField
     Inherits RDObject
 
@@ -42,7 +42,7 @@ Public Class RDIndexField
     ''' </summary>
     Public Overloads Overrides ReadOnly Property Id() As String
         Get
-            Return get_Props("fiId")
+            Return Props("fiId")
         End Get
     End Property
 
@@ -51,58 +51,58 @@ Public Class RDIndexField
         Get
             ' The stored attribute is converted to the enum. A number outside the listed members
             ' still converts and keeps its raw value.
-            Return CType(get_Props("fieldType"), FieldType)
+            Return CType(Props("fieldType"), FieldType)
         End Get
         Set(ByVal Value As FieldType)
-            set_Props("fieldType", CInt(Value))
+            Props("fieldType") = CInt(Value)
         End Set
     End Property
 
     ''' <remarks>字段长度</remarks>
     Public Property FieldLength() As Integer
         Get
-            Return CType(get_Props("fieldLength"), Integer)
+            Return CType(Props("fieldLength"), Integer)
         End Get
         Set(ByVal Value As Integer)
-            set_Props("fieldLength", Value)
+            Props("fieldLength") = Value
         End Set
     End Property
 
     ''' <remarks>默认值</remarks>
     Public Property FieldDefault() As String
         Get
-            Return get_Props("fieldDefault")
+            Return Props("fieldDefault")
         End Get
         Set(ByVal Value As String)
-            set_Props("fieldDefault", Value)
+            Props("fieldDefault") = Value
         End Set
     End Property
 
     Public Property FieldPosition() As String
         Get
-            Return get_Props("fieldPosition")
+            Return Props("fieldPosition")
         End Get
         Set(ByVal Value As String)
-            set_Props("fieldPosition", Value)
+            Props("fieldPosition") = Value
         End Set
     End Property
 
     Public Property FieldLookup() As String
         Get
-            Return get_Props("fieldLookup")
+            Return Props("fieldLookup")
         End Get
         Set(ByVal Value As String)
-            set_Props("fieldLookup", Value)
+            Props("fieldLookup") = Value
         End Set
     End Property
 
     ''' <remarks>显示格式</remarks>
     Public Property FieldFormat() As String
         Get
-            Return get_Props("fieldFormat")
+            Return Props("fieldFormat")
         End Get
         Set(ByVal Value As String)
-            set_Props("fieldFormat", Value)
+            Props("fieldFormat") = Value
         End Set
     End Property
 
@@ -111,10 +111,10 @@ Public Class RDIndexField
         Get
             ' The stored text goes through a VB Boolean conversion, so both "True"/"False" and
             ' numeric text such as "0" or "1" are accepted.
-            Return CType(get_Props("fieldIsRequired"), Boolean)
+            Return CType(Props("fieldIsRequired"), Boolean)
         End Get
         Set(ByVal Value As Boolean)
-            set_Props("fieldIsRequired", Value)
+            Props("fieldIsRequired") = Value
         End Set
     End Property
 
@@ -123,7 +123,7 @@ Public Class RDIndexField
         Get
             ' The comparison ignores case and surrounding spaces, so " TRUE " counts as true. Any
             ' other text, including "1", is false.
-            Return (get_Props("isControl").ToString.ToLower.Trim = "true")
+            Return (Props("isControl").ToString.ToLower.Trim = "true")
         End Get
     End Property
 
@@ -131,17 +131,17 @@ Public Class RDIndexField
     ''' <remarks>多个取值</remarks>
     Public Property FieldIsMultiple() As Boolean
         Get
-            Return CType(get_Props("fieldIsMultiple"), Boolean)
+            Return CType(Props("fieldIsMultiple"), Boolean)
         End Get
         Set(ByVal Value As Boolean)
-            set_Props("fieldIsMultiple", Value)
+            Props("fieldIsMultiple") = Value
         End Set
     End Property
 
     ''' <remarks>对应卡片模板上的控件Id</remarks>
     Public ReadOnly Property RelateCardId() As Long
         Get
-            Return CType(get_Props("relateCardId"), Long)
+            Return CType(Props("relateCardId"), Long)
         End Get
     End Property
 
@@ -150,8 +150,8 @@ Public Class RDIndexField
         Get
             ' A missing or empty attribute means editable. Only the exact text "0" makes the field
             ' read-only, so "false" still returns True.
-            If String.IsNullOrEmpty(get_Props("isEditable")) Then Return True
-            If get_Props("isEditable") = "0" Then Return False
+            If String.IsNullOrEmpty(Props("isEditable")) Then Return True
+            If Props("isEditable") = "0" Then Return False
             Return True
         End Get
     End Property
@@ -160,7 +160,17 @@ Public Class RDIndexField
         Get
             ' CLng throws on empty or non-numeric text, unlike IsEditable, which has a default for
             ' a missing value.
-            Return CLng(get_Props("lookupInputType"))
+            Return CLng(Props("lookupInputType"))
         End Get
     End Property
+    ''' <summary>
+    ''' A field whose fieldLookup names a lookup gets that lookup from the server.
+    ''' </summary>
+    Friend Sub New(ByRef srv As RDServer, ByRef node As Xml.XmlNode, ByRef parent As RDIndexCard)
+        MyBase.New(node, parent)
+        _srv = srv
+        If IsNumeric(FieldLookup) AndAlso CLng(FieldLookup) > 0 Then
+            _lookup = srv.GetLookupById(CLng(FieldLookup))
+        End If
+    End Sub
 End Class

@@ -2,7 +2,7 @@ Option Strict On
 ''' <summary>
 ''' Directory (LDAP) settings as stored on the server. Only the name can be changed here.
 ''' </summary>
-<Runtime.InteropServices.Guid("BD0F04D8-D0FD-476e-AEC6-4131F8E9B5DD"), ComClass(RDLDAPConfig.ClassId, RDLDAPConfig.InterfaceId, RDLDAPConfig.EventsId)> _
+<ComClass(RDLDAPConfig.ClassId, RDLDAPConfig.InterfaceId, RDLDAPConfig.EventsId)> _
 Public Class RDLDAPConfig
 
     Inherits RDXmlObject
@@ -17,29 +17,36 @@ Public Class RDLDAPConfig
         Get
             ' Under Option Strict On the conversion must be explicit. Empty or non-numeric text
             ' throws.
-            Return CLng(get_Props("id"))
+            Return CLng(Props("id"))
         End Get
     End Property
 
     Public Property Name() As String
         Get
             ' The name is stored as the "ouName" attribute, not "name".
-            Return get_Props("ouName")
+            Return Props("ouName")
         End Get
         Set(ByVal Value As String)
-            set_Props("ouName", Value)
+            Props("ouName") = Value
         End Set
     End Property
 
+    ''' <summary>
+    ''' The authenticationType values of a domain.
+    ''' </summary>
+    Public Enum LDAPType
+        JWT = 3
+    End Enum
+
     Public ReadOnly Property AuthenticationType() As Integer
         Get
-            Return CInt(get_Props("authenticationType"))
+            Return CInt(Props("authenticationType"))
         End Get
     End Property
 
     Public ReadOnly Property OuPath() As String
         Get
-            Return get_Props("ouPath")
+            Return Props("ouPath")
         End Get
     End Property
 

@@ -4,7 +4,7 @@ Imports System.Xml
 ''' Lookup list of an index field. Its items are fetched from the server on each call and are not
 ''' cached.
 ''' </summary>
-<Runtime.InteropServices.Guid("DA55A21C-4704-4146-9B4A-3271FF3B3BF7"), ComClass(RDLookup.ClassId, RDLookup.InterfaceId, RDLookup.EventsId)> _
+<ComClass(RDLookup.ClassId, RDLookup.InterfaceId, RDLookup.EventsId)> _
 Public Class RDLookup
     Inherits RDXmlObject
 
@@ -22,16 +22,16 @@ Public Class RDLookup
     Public ReadOnly Property Id() As String
         Get
             ' The key is stored as "lId". All server item queries send this value.
-            Return get_Props("lId")
+            Return Props("lId")
         End Get
     End Property
 
     Public Property Name() As String
         Get
-            Return get_Props("name")
+            Return Props("name")
         End Get
         Set(ByVal Value As String)
-            set_Props("name", Value)
+            Props("name") = Value
         End Set
     End Property
 
@@ -43,10 +43,10 @@ Public Class RDLookup
 
     Public Property LookupType() As ELookupType
         Get
-            Return CType(get_Props("lookupType"), ELookupType)
+            Return CType(Props("lookupType"), ELookupType)
         End Get
         Set(ByVal Value As ELookupType)
-            set_Props("lookupType", CInt(Value))
+            Props("lookupType") = CInt(Value)
         End Set
     End Property
 
@@ -75,7 +75,7 @@ Public Class RDLookup
         ' Only Table and TableAccess lookups are backed by an index card. Because `And` does not
         ' short-circuit, LookupType is read on every call.
         If _ic Is Nothing And (LookupType = ELookupType.Table Or LookupType = ELookupType.TableAccess) Then
-            Dim icId As String = get_Props("indexCardId")
+            Dim icId As String = Props("indexCardId")
             ' A missing or non-numeric id returns Nothing. Nothing is cached then, so the next
             ' call tries again.
             If IsNumeric(icId) Then
@@ -145,4 +145,15 @@ Public Class RDLookup
 
 #End Region
 
+    ''' <summary>
+    ''' The options are the texts of the node's child elements.
+    ''' </summary>
+    Friend Sub New(ByRef srv As RDServer, ByRef node As XmlNode)
+        MyBase.New(node, Nothing)
+        _srv = srv
+        _options = New ArrayList
+        For Each o As XmlNode In node.ChildNodes
+            _options.Add(o.InnerText)
+        Next
+    End Sub
 End Class

@@ -48,4 +48,27 @@ Public Class RDLookupItem
     End Sub
 
 
+    Friend Sub New(ByRef srv As RDServer, ByRef node As XmlNode, ByRef parent As RDLookup)
+        MyBase.New(node, parent)
+        _srv = srv
+    End Sub
+
+    ''' <summary>
+    ''' The item's values as the Props element that AddLookupItem and UpdateLookupItem take, e.g.
+    ''' "&lt;Props&gt;&lt;Field7&gt;abc&lt;/Field7&gt;&lt;/Props&gt;".
+    ''' </summary>
+    Private Function PreparePara() As String
+        Dim doc As New XmlDocument
+        Dim n As XmlNode = doc.CreateElement("Props")
+        If Node Is Nothing Then
+            For Each k As String In _value.Keys
+                n.AppendChild(doc.CreateElement(k)).InnerText = CStr(_value(k))
+            Next
+        Else
+            For Each a As XmlAttribute In Node.Attributes
+                If a.Name.StartsWith("Field") Then n.AppendChild(doc.CreateElement(a.Name)).InnerText = a.Value
+            Next
+        End If
+        Return n.OuterXml
+    End Function
 End Class

@@ -57,4 +57,7 @@ Public Class RDMailCaptureProfile
         End Get
     End Property
 
+    Friend Sub New(ByRef srv As RDServer, ByRef node As XmlNode)
+        MyBase.New(node, Nothing)
+    End Sub
 End Class

@@ -49,4 +49,8 @@ Public Class RDMyFavorite
         End Get
     End Property
 
+    Friend Sub New(ByRef srv As RDServer, ByRef node As XmlNode, ByRef parent As RDXmlObject)
+        MyBase.New(node, parent)
+        _srv = srv
+    End Sub
 End Class

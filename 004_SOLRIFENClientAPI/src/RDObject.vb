@@ -1,6 +1,6 @@
 Option Strict On
 
-<Runtime.InteropServices.Guid("538E0BA5-878C-418d-9E69-DAA46D9175E1"), ComClass(RDObject.ClassId, RDObject.InterfaceId, RDObject.EventsId)> _
+<ComClass(RDObject.ClassId, RDObject.InterfaceId, RDObject.EventsId)> _
 Public Class RDObject
     Inherits RDXmlObject
 
@@ -53,7 +53,7 @@ Public Class RDObject
     ''' </summary>
     Public Overridable ReadOnly Property Id() As String
         Get
-            Return get_Props("sId")
+            Return Props("sId")
         End Get
     End Property
 
@@ -76,12 +76,12 @@ Public Class RDObject
             ' A known parent takes precedence over the node's own parentId. The parent's "sId"
             ' attribute is read directly, not its overridable Id.
             If Not _parent Is Nothing Then
-                Return _parent.get_Props("sId")
+                Return _parent.Props("sId")
             ElseIf Node Is Nothing Then
                 ' With no parent and no node, the result is "0".
                 Return CStr(0)
             Else
-                Return get_Props("parentId")
+                Return Props("parentId")
             End If
         End Get
     End Property
@@ -89,41 +89,41 @@ Public Class RDObject
     ''' <remarks>所有者Id</remarks>
     Public ReadOnly Property OwnerId() As String
         Get
-            Return get_Props("ownerId")
+            Return Props("ownerId")
         End Get
     End Property
 
     ''' <remarks>名称</remarks>
     Public Property Name() As String
         Get
-            Return get_Props("objName")
+            Return Props("objName")
         End Get
         Set(ByVal Value As String)
-            set_Props("objName", Value)
+            Props("objName") = Value
         End Set
     End Property
 
     ''' <remarks>描述</remarks>
     Public Property Desc() As String
         Get
-            Return get_Props("objDesc")
+            Return Props("objDesc")
         End Get
         Set(ByVal Value As String)
-            set_Props("objDesc", Value)
+            Props("objDesc") = Value
         End Set
     End Property
 
     ''' <remarks>创建时间</remarks>
     Public ReadOnly Property CreateDate() As String
         Get
-            Return get_Props("createDate")
+            Return Props("createDate")
         End Get
     End Property
 
     ''' <remarks>修改时间</remarks>
     Public ReadOnly Property ModifyDate() As String
         Get
-            Return get_Props("modifyDate")
+            Return Props("modifyDate")
         End Get
     End Property
 
@@ -143,7 +143,7 @@ Public Class RDObject
     Public ReadOnly Property Type() As SecuType
         Get
             ' A stored number without a member still converts and keeps its raw value.
-            Return CType(get_Props("type"), SecuType)
+            Return CType(Props("type"), SecuType)
         End Get
     End Property
     Friend Sub New(ByRef node As System.Xml.XmlNode, ByRef parent As RDXmlObject)

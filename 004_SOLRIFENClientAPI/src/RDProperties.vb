@@ -1,6 +1,6 @@
 Imports System.Xml
 
-<Runtime.InteropServices.Guid("C557C703-9D60-434d-8850-6E71890B524D"), ComClass(RDProperties.ClassId, RDProperties.InterfaceId, RDProperties.EventsId)> _
+<ComClass(RDProperties.ClassId, RDProperties.InterfaceId, RDProperties.EventsId)> _
 Partial Public Class RDProperties
     Inherits RDSecuObjects
 
@@ -52,8 +52,8 @@ Partial Public Class RDProperties
             ' The first object holding a non-empty value wins. When none does, the result is an
             ' empty string, never Nothing.
             For Each s As RDXmlObject In _sysPropsList
-                If Not String.IsNullOrEmpty(s.get_Props("Field" & fId)) Then
-                    Return s.get_Props("Field" & fId)
+                If Not String.IsNullOrEmpty(s.Props("Field" & fId)) Then
+                    Return s.Props("Field" & fId)
                 End If
             Next
             Return ""
@@ -62,7 +62,7 @@ Partial Public Class RDProperties
             '更新系统属性（union可能带来）
             For Each s As RDXmlObject In _sysPropsList
                 ' The value is written to every object so later reads by id see it at once.
-                s.set_Props("Field" & fId, Value)
+                s.Props("Field" & fId) = Value
             Next
             ' The boxed Long key is what makes toUpdateNode emit a "Field<id>" element.
             If _modified.ContainsKey(fId) Then
@@ -92,6 +92,18 @@ Partial Public Class RDProperties
             End If
         End Set
     End Property
+
+    ''' <summary>
+    ''' The id of the index field of that name on this object's index card, or 0 when there is none.
+    ''' </summary>
+    Private Function getFieldIdByName(ByVal fieldName As String) As Long
+        For Each f As RDIndexField In ObjIndexCard.IndexFields
+            If f.Name = fieldName Then
+                Return CLng(f.Id)
+            End If
+        Next
+        Return 0
+    End Function
 
     Public Sub New(ByRef srv As RDServer, ByRef node As XmlNode, ByRef parent As RDObject)
         MyBase.New(srv, node, parent)

@@ -75,4 +75,8 @@ Public Class RDRole
         End Get
     End Property
 
+    Friend Sub New(ByRef srv As RDServer, ByRef node As Xml.XmlNode)
+        MyBase.New(node, Nothing)
+        _srv = srv
+    End Sub
 End Class

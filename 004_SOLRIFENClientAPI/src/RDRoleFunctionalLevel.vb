@@ -174,4 +174,8 @@ Public Class RDRoleFunctionalLevel
         End If
     End Sub
 
+    Friend Sub New(ByRef srv As RDServer, ByRef node As Xml.XmlNode)
+        MyBase.New(node, Nothing)
+        _srv = srv
+    End Sub
 End Class

@@ -298,4 +298,8 @@ Public Class RDSecuObjects
         End Sub
     End Class
 
+    Public Sub New(ByRef srv As RDServer, ByRef node As XmlNode, ByRef parent As RDObject)
+        MyBase.New(node, parent)
+        _srv = srv
+    End Sub
 End Class

@@ -171,4 +171,9 @@ Public Class RDShareObject
             Return _srv.SecuObjectsObj.RemoveShare(sId, Id)
         End If
     End Function
+    Friend Sub New(ByRef srv As RDServer, ByRef node As Xml.XmlNode, ByRef folder As RDFolder)
+        MyBase.New(node, folder)
+        _srv = srv
+        _af = folder
+    End Sub
 End Class

@@ -164,6 +164,18 @@ Public Class RDUser
         End Get
     End Property
 
+    ''' <summary>
+    ''' The user's personal folder, fetched from the server once and then cached.
+    ''' </summary>
+    ReadOnly Property PersonalFolder() As RDFolder
+        Get
+            If _personalFolder Is Nothing Then
+                _personalFolder = New RDFolder(_srv, _srv.HandleResult(_srv.UserRolesObj.GetPersonalFolderByUId(CLng(Id))), Nothing)
+            End If
+            Return _personalFolder
+        End Get
+    End Property
+
     Property PasswordNeverExpire() As Boolean
         Get
             Return Props("passwordNeverExpire")
@@ -275,4 +287,14 @@ Public Class RDUser
         Next
         Return r
     End Function
+    ''' <summary>
+    ''' orgNode, when given, is the user's organisation as sent with the log-in environment.
+    ''' </summary>
+    Friend Sub New(ByRef srv As RDServer, ByRef node As XmlNode, ByRef reportTo As RDUser, ByRef orgNode As XmlNode)
+        MyBase.New(node, reportTo)
+        _srv = srv
+        If orgNode IsNot Nothing Then
+            _organization = New RDOrganization(orgNode, Me)
+        End If
+    End Sub
 End Class

@@ -84,4 +84,8 @@ Public Class RDVersion
     Function GetFileStream() As Stream
         Return _srv.GetFileStream(Me)
     End Function
+    Public Sub New(ByRef srv As RDServer, ByRef node As Xml.XmlNode, ByRef parent As RDObject)
+        MyBase.New(node, parent)
+        _srv = srv
+    End Sub
 End Class

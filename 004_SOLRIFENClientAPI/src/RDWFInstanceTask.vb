@@ -109,6 +109,9 @@ Public Class RDWFInstanceTask
         End Get
     End Property
 
+    Friend Sub New(ByRef node As Xml.XmlNode, ByRef parent As RDXmlObject)
+        MyBase.New(node, parent)
+    End Sub
 End Class
 
 Public Class RDWFInstanceTaskRecipient
@@ -150,4 +153,7 @@ Public Class RDWFInstanceTaskRecipient
         End Get
     End Property
 
+    Friend Sub New(ByRef node As Xml.XmlNode, ByRef parent As RDXmlObject)
+        MyBase.New(node, parent)
+    End Sub
 End Class

@@ -60,4 +60,7 @@ Public Class RDWorkflowInstance
     Public Sub Update()
         _srv.HandleResult(_srv.PropertyObjectsObj.UpdateProps(Id, Name, Desc, toUpdateNode))
     End Sub
+    Public Sub New(ByRef srv As RDServer, ByRef node As Xml.XmlNode, ByRef parent As RDObject)
+        MyBase.New(srv, node, parent)
+    End Sub
 End Class
