@@ -556,16 +556,18 @@ Public Class RDServer
     ''' </summary>
     Private Sub InitAfterLogin()
         _rootFolder.Clear()
+        _workflowFolder.Clear()
+        _systemFolder.Clear()
         Dim node = UserRolesObj.GetUserEnviornmentSetting()
         Dim rnode = HandleResult(node)
-        If rnode.Attributes.Item("DateFormat") IsNot Nothing Then
-            _dateFormat = rnode.Attributes.Item("DateFormat").Value
+        If rnode.Attributes("DateFormat") IsNot Nothing Then
+            _dateFormat = rnode.Attributes("DateFormat").Value
         End If
-        If rnode.Attributes.Item("DateTimeFormat") IsNot Nothing Then
-            _dateTimeFormat = rnode.Attributes.Item("DateTimeFormat").Value
+        If rnode.Attributes("DateTimeFormat") IsNot Nothing Then
+            _dateTimeFormat = rnode.Attributes("DateTimeFormat").Value
         End If
-        If rnode.Attributes.Item("inbox") IsNot Nothing Then
-            _inboxCount = CInt(rnode.Attributes.Item("inbox").Value)
+        If rnode.Attributes("inbox") IsNot Nothing Then
+            _inboxCount = CInt(rnode.Attributes("inbox").Value)
         End If
 
         node = rnode.Item("RDUser")
@@ -1718,6 +1720,7 @@ Public Class RDServer
                 _uploadedSize = 0
                 _uploadCompleted = False
                 _uploadResult = ""
+                _stream = fin
                 _br = New IO.BinaryReader(fin)
                 _p = p
                 _c = c
@@ -1727,22 +1730,28 @@ Public Class RDServer
                 ' Chunks are uploaded synchronously on a thread-pool thread. The progress callback
                 ' is therefore invoked off the caller's thread, and UI callers must marshal it.
                 Task.Run(Sub()
-                             Dim barr = _br.ReadBytes(_srv.ChunkSize)
-                             Do Until barr.Length = 0
-                                 Dim r = _mfuObj.UploadChunk(_identifier, barr)
-                                 If r.StartsWith("Error:") Then
-                                     Throw New Exception(r)
-                                 End If
-                                 _uploadedSize += barr.Length
-                                 If _p IsNot Nothing Then
-                                     _p.Invoke(_uploadedSize, pLen)
-                                 End If
-                                 If _identifier = "" Then
-                                     _identifier = r
-                                 End If
-                                 barr = _br.ReadBytes(_srv.ChunkSize)
-                             Loop
-                             FinalizeUpload()
+                             ' A failed chunk ends the upload: it is cancelled and the callback gets
+                             ' the error.
+                             Try
+                                 Dim barr = _br.ReadBytes(_srv.ChunkSize)
+                                 Do Until barr.Length = 0
+                                     Dim r = _mfuObj.UploadChunk(_identifier, barr)
+                                     If r.StartsWith("Error:") Then
+                                         Throw New Exception(r)
+                                     End If
+                                     _uploadedSize += barr.Length
+                                     If _p IsNot Nothing Then
+                                         _p.Invoke(_uploadedSize, pLen)
+                                     End If
+                                     If _identifier = "" Then
+                                         _identifier = r
+                                     End If
+                                     barr = _br.ReadBytes(_srv.ChunkSize)
+                                 Loop
+                                 FinalizeUpload()
+                             Catch ex As Exception
+                                 UploadEnd(ex.Message, True)
+                             End Try
                          End Sub)
             Else
                 Throw New Exception("Current upload is not complete!")
