@@ -132,6 +132,13 @@ Partial Public Class RDProperties
         Return n
     End Function
 
+    ''' <summary>
+    ''' Sends the index values changed through Properties to the server.
+    ''' </summary>
+    Public Sub UpdateProps()
+        updateProperty(_srv)
+    End Sub
+
     Protected Sub updateProperty(ByRef srv As RDServer)
         If _modified.Count > 0 Then
             _sysPropsList = New List(Of RDXmlObject)

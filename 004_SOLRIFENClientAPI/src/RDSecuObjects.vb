@@ -86,7 +86,7 @@ Public Class RDSecuObjects
         Dim objs As New List(Of RDComment)
         Dim node As XmlNode = _srv.HandleResult(_srv.SecuObjectsObj.GetComments(Me.Id))
         For Each n As XmlNode In node.ChildNodes
-            Dim obj As New RDComment(n, Nothing)
+            Dim obj As New RDComment(n, Me)
             objs.Add(obj)
         Next
         Return objs
@@ -95,7 +95,7 @@ Public Class RDSecuObjects
         Dim objs As New List(Of RDComment)
         Dim node As XmlNode = _srv.HandleResult(_srv.SecuObjectsObj.GetDeltaComments(Me.Id, comId))
         For Each n As XmlNode In node.ChildNodes
-            Dim obj As New RDComment(n, Nothing)
+            Dim obj As New RDComment(n, Me)
             objs.Add(obj)
         Next
         Return objs
@@ -103,7 +103,7 @@ Public Class RDSecuObjects
 
     Public Function AddComment(relateId As Long, comment As String) As RDComment
         Dim node As XmlNode = _srv.HandleResult(_srv.SecuObjectsObj.AddComment(Me.Id, relateId, comment))
-        Dim obj As New RDComment(node, Nothing)
+        Dim obj As New RDComment(node, Me)
         Return obj
     End Function
     Friend Sub DeleteComment(comId As Long)

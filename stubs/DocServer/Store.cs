@@ -34,6 +34,7 @@ namespace DocServer
         readonly Dictionary<string, List<long>> recent = new Dictionary<string, List<long>>();
         long nextId;
         public int PendingUploads => uploads.Count;
+        Session current;
         delegate object Method(Session s, Args a);
         readonly Dictionary<string, Method> methods = new Dictionary<string, Method>();
 
@@ -43,11 +44,13 @@ namespace DocServer
             this.url = url;
             data = dataFolder;
             Directory.CreateDirectory(data);
-            nextId = seed.Descendants().Select(e => (long?)e.Attribute("sId") ?? 0).Max() + 1;
+            nextId = seed.Descendants().Attributes().Where(a => a.Name.LocalName.EndsWith("Id") || a.Name.LocalName == "id")
+                .Select(a => long.TryParse(a.Value, out var v) ? v : 0).Max() + 1;
             foreach (var area in new[] { "RootFolder", "WorkflowFolder", "SystemFolder", "PersonalFolders" })
                 foreach (var f in seed.Element(area)?.Elements() ?? Enumerable.Empty<XElement>())
                     Load(f, 0, 0);
             Register();
+            RegisterData();
         }
 
         void Load(XElement e, long parentId, long rootId)
@@ -60,7 +63,7 @@ namespace DocServer
             Defaults(o);
             Objects[id] = o;
             if (e.Name == "RDDocument") AddVersion(o, Encoding.UTF8.GetBytes((string)e.Attribute("content") ?? ""), null);
-            foreach (var c in e.Elements().Where(c => c.Name == "RDFolder" || c.Name == "RDDocument"))
+            foreach (var c in e.Elements().Where(c => c.Name == "RDFolder" || c.Name == "RDDocument" || c.Name == "RDWFInstance"))
                 Load(c, id, rootId == 0 ? id : rootId);
         }
 
@@ -100,6 +103,7 @@ namespace DocServer
         {
             if (!methods.TryGetValue(method, out var m)) throw new Exception("Server did not recognize the method " + method);
             if (s.User == null && !Anonymous.Contains(method)) return Error("Session expired, please log in again.");
+            current = s;
             return m(s, a);
         }
 
@@ -117,7 +121,12 @@ namespace DocServer
         IEnumerable<XElement> Descendants(long id, Session s = null) =>
             Children(id).SelectMany(c => new[] { c }.Concat(c.Name == "RDFolder" && (s == null || !Locked(s, Id(c))) ? Descendants(Id(c), s) : Enumerable.Empty<XElement>()));
 
-        XElement Copy(XElement o) => new XElement(o);
+        XElement Copy(XElement o)
+        {
+            var c = new XElement(o);
+            if (o.Name == "RDFolder" || o.Name == "RDDocument") Set(c, "ActiveAccessCode", ActiveAccess(o));
+            return c;
+        }
 
         XElement List(string name, IEnumerable<XElement> items) => new XElement(name, items.Select(Copy));
 
