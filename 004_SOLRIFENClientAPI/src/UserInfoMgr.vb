@@ -119,9 +119,9 @@ Public Class UserInfoMgr
     Public Function GetSaved() As UserInfo
         Dim res As New UserInfo
         Dim sr As New StreamReader(_infopath + "\credential.dat")
-        res.LoginUid = Encryptor.DecryptString(sr.ReadLine, "")
-        res.LoginPwd = Encryptor.DecryptString(sr.ReadLine, "")
-        res.Domain = Encryptor.DecryptString(sr.ReadLine, "")
+        res.LoginUid = Encryptor.DecryptString(sr.ReadLine, "UID_ENCRYPTION_KEY")
+        res.LoginPwd = Encryptor.DecryptString(sr.ReadLine, "PWD_ENCRYPTION_KEY")
+        res.Domain = Encryptor.DecryptString(sr.ReadLine, "DOMAIN_ENCRYPTION_KEY")
         sr.Close()
         Return res
     End Function

@@ -212,6 +212,7 @@ namespace DocServer
             var o = Obj(id);
             if (o == null) return "Object not found.";
             Set(o, "markDelete", "true");
+            Log(o.Name == "RDFolder" ? 11 : 15, o, Parent(o), Parent(o));
             return "";
         }
 
@@ -222,6 +223,7 @@ namespace DocServer
             var target = Obj(newParent);
             if (o == null || target == null || target.Name != "RDFolder") return Error("Object not found.");
             if (Id(o) == newParent || Descendants(id).Any(d => Id(d) == newParent)) return Error("A folder cannot be moved into itself.");
+            Log(o.Name == "RDFolder" ? 10 : 14, o, Parent(o), newParent);
             Set(o, "parentId", newParent);
             Set(o, "rootId", (string)target.Attribute("rootId"));
             return null;

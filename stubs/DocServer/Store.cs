@@ -51,6 +51,7 @@ namespace DocServer
                     Load(f, 0, 0);
             Register();
             RegisterData();
+            RegisterMore();
         }
 
         void Load(XElement e, long parentId, long rootId)
@@ -147,6 +148,7 @@ namespace DocServer
                 new XAttribute("parentId", parentId), new XAttribute("rootId", (long?)parent?.Attribute("rootId") ?? 0));
             Defaults(o);
             Objects[Id(o)] = o;
+            Log(kind == "RDFolder" ? 8 : 12, o, parentId, parentId);
             return o;
         }
 
@@ -225,6 +227,7 @@ namespace DocServer
                 new XAttribute("extension", (string)doc.Attribute("documentExtension") ?? ""), new XAttribute("markDelete", "false"),
                 new XAttribute("createDate", DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")), new XAttribute("type", 2), new XAttribute("tiffPageCount", 0));
             Versions[Id(v)] = v;
+            if (old != null) Log(13, doc, Parent(doc), Parent(doc), (string)doc.Attribute("versionLabel"), major + ".0");
             File.WriteAllBytes(ContentPath(Id(v)), content);
             if (preview != null) File.WriteAllBytes(PreviewPath(Id(v), 1), preview);
             Set(doc, "versionLabel", major + ".0");
