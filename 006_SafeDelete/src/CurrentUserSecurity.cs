@@ -14,7 +14,7 @@ namespace SafeDelete
     /// The only suggested way to create an object of CurrentUserSecurity is using the default construct method.
     /// This method will help to setup the current user and pricipal.
     /// </remarks>
-    internal class CurrentUserSecurity
+    internal partial class CurrentUserSecurity
     {
         //the current windows user
         private readonly WindowsIdentity _currentUser;

@@ -122,6 +122,29 @@ namespace DocServer
                 return new XElement("Rule", new XElement("Value", string.Format((string)rule.Attribute("format"), next)));
             };
 
+            methods["CheckOut"] = (s, a) =>
+            {
+                if (!(Obj(a.L("dId")) is XElement d) || d.Name != "RDDocument") return Error("Document not found.");
+                if ((string)d.Attribute("isCheckedOut") == "true" && (string)d.Attribute("checkOutById") != (string)s.User.Attribute("uId"))
+                    return Error("The document is checked out by " + (string)d.Attribute("checkOutBy") + ".");
+                Set(d, "isCheckedOut", "true");
+                Set(d, "checkOutBy", (string)s.User.Attribute("objName"));
+                Set(d, "checkOutById", (string)s.User.Attribute("uId"));
+                Log(16, d, Parent(d), Parent(d));
+                return Copy(d);
+            };
+            methods["Discard"] = (s, a) =>
+            {
+                if (!(Obj(a.L("dId")) is XElement d) || d.Name != "RDDocument") return Error("Document not found.");
+                if ((string)d.Attribute("isCheckedOut") != "true") return Error("The document is not checked out.");
+                if ((string)d.Attribute("checkOutById") != (string)s.User.Attribute("uId")) return Error("The document is checked out by " + (string)d.Attribute("checkOutBy") + ".");
+                Set(d, "isCheckedOut", "false");
+                Set(d, "checkOutBy", "");
+                Set(d, "checkOutById", 0);
+                Log(19, d, Parent(d), Parent(d));
+                return Copy(d);
+            };
+
             // ---- C4 versions ----
             methods["GetVersionHistory"] = (s, a) => List("Versions", Versions.Values.Where(v => Parent(v) == a.L("dId")).OrderByDescending(Id));
             methods["GetVersion"] = (s, a) => Obj(a.L("dId")) is XElement d && CurrentVersion(d) is XElement v ? Copy(v) : Error("Document not found.");

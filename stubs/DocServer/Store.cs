@@ -188,8 +188,9 @@ namespace DocServer
             switch (((string)c.Element("Operator") ?? "=").Trim().ToLowerInvariant())
             {
                 case "like":
-                    var pattern = "^" + Regex.Escape(value).Replace("%", ".*").Replace("_", ".") + "$";
-                    return Regex.IsMatch(actual, value.Contains("%") ? pattern : Regex.Escape(value), RegexOptions.IgnoreCase);
+                    // % and * stand for any text, _ for one character; with none, the value may stand anywhere
+                    var pattern = "^" + Regex.Escape(value).Replace("%", ".*").Replace("\\*", ".*").Replace("_", ".") + "$";
+                    return Regex.IsMatch(actual, value.IndexOfAny(new[] { '%', '*' }) >= 0 ? pattern : Regex.Escape(value), RegexOptions.IgnoreCase);
                 case "<>": return Compare(actual, value) != 0;
                 case ">": return Compare(actual, value) > 0;
                 case ">=": return Compare(actual, value) >= 0;

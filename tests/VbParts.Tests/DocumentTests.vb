@@ -42,8 +42,8 @@ Public Class DocumentTests
         Assert.Equal({"Plan.docx"}, srv.GetRecentAccessDocument().Select(Function(d) d.Name))
         Assert.Equal({"Alpha"}, srv.GetRecentAccessFolder().Select(Function(f) f.Name))
         Assert.Equal({"Letter.docx", "Report.xlsx"}, srv.GetDocumentTemplateList(2).Cast(Of RDDocument).Select(Function(d) d.Name))
-        Assert.Equal("DOC-0001", srv.GetRuleNextValue(1))
-        Assert.Equal("DOC-0002", srv.GetRuleNextValue(1))
+        Assert.Equal("URA000001", srv.GetRuleNextValue(1))
+        Assert.Equal("URA000002", srv.GetRuleNextValue(1))
         Assert.IsType(Of RDFolder)(srv.GetSecuObjectById(5))
 
         Assert.Equal("", plan.moveDocument("5"))

@@ -1,0 +1,56 @@
+using System;
+using System.IO;
+using System.Linq;
+using System.Windows.Forms;
+using SOLRIFEN.Interface;
+using Xunit;
+
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
+namespace CsParts.Tests
+{
+    /// <summary>
+    /// Starts the document server stand-in in-process on a free port for each test, gives the
+    /// add-ins' settings a folder of their own, and logs in through the Setup dialog.
+    /// </summary>
+    public abstract class WithServer : IDisposable
+    {
+        protected readonly DocServer.Server Server;
+        protected readonly string Home = Path.Combine(Path.GetTempPath(), "backend-" + Guid.NewGuid().ToString("N"));
+
+        protected WithServer()
+        {
+            Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Home, "config"));
+            Server = new DocServer.Server(DocServer.Server.FreePort(), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "seed.xml"), Path.Combine(Home, "data"));
+            Server.Start();
+        }
+
+        public virtual void Dispose()
+        {
+            Server.Stop();
+            Directory.Delete(Home, true);
+        }
+
+        protected static T[] All<T>(Control root) where T : Control =>
+            root.Controls.Cast<Control>().SelectMany(c => (c is T t ? new[] { t } : new T[0]).Concat(All<T>(c))).ToArray();
+
+        protected static Button ButtonOf(Control root, string text) => All<Button>(root).Single(b => b.Text == text);
+
+        /// <summary>Logs in as a user does: Setup, server address, name and password, Log in.</summary>
+        protected SOLRIFENServer LoggedIn(string user = "admin", string password = "admin")
+        {
+            var server = new SOLRIFENServer();
+            using (var setting = new frmSetting(server))
+            {
+                setting.Show();
+                var boxes = All<TextBox>(setting);
+                boxes[0].Text = Server.Url;
+                boxes[1].Text = user;
+                boxes[2].Text = password;
+                ButtonOf(setting, "Log in").PerformClick();
+                Assert.True(setting.SessionChanged);
+            }
+            return server;
+        }
+    }
+}
