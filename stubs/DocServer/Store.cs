@@ -80,7 +80,10 @@ namespace DocServer
             if (doc)
             {
                 if (o.Attribute("isCheckedOut") == null) { Set(o, "isCheckedOut", "false"); Set(o, "checkOutBy", ""); Set(o, "checkOutById", 0); }
+                foreach (var flag in new[] { "isFinal", "isCollaborating" })
+                    if (o.Attribute(flag) == null) Set(o, flag, "false");
                 if (o.Attribute("documentExtension") == null) Set(o, "documentExtension", Path.GetExtension((string)o.Attribute("objName")));
+                if (o.Attribute("encryptedId") == null) Set(o, "encryptedId", Guid.NewGuid().ToString("N"));
             }
             else
             {
@@ -156,9 +159,12 @@ namespace DocServer
         {
             if (!string.IsNullOrEmpty(sortBy))
             {
-                Func<XElement, string> key = o => (string)o.Attribute(sortBy.Split('.').Last()) ?? "";
+                // folders before documents; "lastModifiedBy.objDesc" is who made the current version
+                var attr = sortBy == "lastModifiedBy.objDesc" ? "versionByDescOrName" : sortBy.Split('.').Last();
+                Func<XElement, string> key = o => (string)o.Attribute(attr) ?? "";
                 var cmp = Comparer<string>.Create((x, y) => decimal.TryParse(x, out var a) && decimal.TryParse(y, out var b) ? a.CompareTo(b) : string.Compare(x, y, StringComparison.OrdinalIgnoreCase));
-                items = asc ? items.OrderBy(key, cmp) : items.OrderByDescending(key, cmp);
+                var folderFirst = items.OrderBy(o => o.Name == "RDFolder" ? 0 : 1);
+                items = asc ? folderFirst.ThenBy(key, cmp) : folderFirst.ThenByDescending(key, cmp);
             }
             items = items.Skip((int)start);
             return count > 0 ? items.Take((int)count) : items;
@@ -238,6 +244,7 @@ namespace DocServer
             Set(doc, "versionChangeDate", v.Attribute("createDate").Value);
             Set(doc, "modifyDate", v.Attribute("createDate").Value);
             Set(doc, "vId", Id(v));
+            Set(doc, "versionByDescOrName", (string)current?.User?.Attribute("objName") ?? ((string)doc.Attribute("ownerObjName")).Split(',').Last());
             Set(doc, "isCheckedOut", "false");
             Set(doc, "checkOutBy", "");
             Set(doc, "checkOutById", 0);

@@ -1,0 +1,45 @@
+using System.Linq;
+using System.Windows.Forms;
+
+namespace SOLRIFEN.Interface
+{
+    /// <summary>
+    /// Asks what to do with a stored document that is being closed; result holds the action
+    /// chosen: CheckIn, SaveAs, Upload, Close, Discard or Cancel.
+    /// </summary>
+    public class frmPrompt : Form
+    {
+        public string result = "Cancel";
+
+        /// <summary>The actions each mode allows: a checked-out document goes back in, a new one or an inbox task's goes up.</summary>
+        static string[] Actions(string mode)
+        {
+            switch (mode)
+            {
+                case "checkout": return new[] { "CheckIn", "SaveAs", "Close", "Discard", "Cancel" };
+                case "create":
+                case "inbox": return new[] { "Upload", "Close", "Discard", "Cancel" };
+                default: return new[] { "Upload", "SaveAs", "Close", "Cancel" };
+            }
+        }
+
+        public frmPrompt(string message, string mode)
+        {
+            Text = "eSOLRIFEN";
+            FormBorderStyle = FormBorderStyle.FixedDialog;
+            StartPosition = FormStartPosition.CenterScreen;
+            MinimizeBox = MaximizeBox = false;
+            AutoSize = true;
+            var buttons = new FlowLayoutPanel { AutoSize = true, Dock = DockStyle.Bottom };
+            foreach (var action in Actions(mode))
+            {
+                var button = new Button { Text = action == "CheckIn" ? "Check In" : action == "SaveAs" ? "Save As" : action, Name = "btn" + action, AutoSize = true };
+                button.Click += (s, e) => { result = action; DialogResult = action == "Cancel" ? DialogResult.Cancel : DialogResult.OK; };
+                buttons.Controls.Add(button);
+            }
+            Controls.Add(new Label { Text = message, AutoSize = true, Dock = DockStyle.Top, Padding = new Padding(8) });
+            Controls.Add(buttons);
+            CancelButton = buttons.Controls.Cast<Button>().Last();
+        }
+    }
+}
