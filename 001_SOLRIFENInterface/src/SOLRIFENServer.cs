@@ -15,6 +15,9 @@ namespace SOLRIFEN.Interface
     public class SOLRIFENServer
     {
         public RDServer Srv { get; private set; }
+
+        /// <summary>The session for a data call: logged in again without asking when it is gone.</summary>
+        RDServer Live => Connect(false) ? Srv : throw new InvalidOperationException("Not logged in to the server.");
         Dictionary<string, string> qrSetting;
 
         /// <summary>
@@ -69,36 +72,36 @@ namespace SOLRIFEN.Interface
 
         public ArrayList GetChildFolders(RDFolder folder, bool _) => folder.GetChildFolders();
         public ArrayList GetFolderFullPath(RDFolder folder, bool _) => folder.GetFolderFullPath();
-        public List<object> GetMyFavor(int start, int count, bool _) => Srv.GetMyFavorList(start, count, "", true);
-        public List<RDDocument> GetRecentAccessDocument(bool _) => Srv.GetRecentAccessDocument();
-        public List<RDFolder> GetRecentAccessFolder(bool _) => Srv.GetRecentAccessFolder();
-        public List<object> GetDocumentTemplateList(long targetFolderId, long templateFolderId, bool _) => Srv.GetDocumentTemplateList(targetFolderId, templateFolderId);
-        public List<RDInbox> GetInbox(int offset, int length, bool _) => Srv.GetInbox(offset, length);
+        public List<object> GetMyFavor(int start, int count, bool _) => Live.GetMyFavorList(start, count, "", true);
+        public List<RDDocument> GetRecentAccessDocument(bool _) => Live.GetRecentAccessDocument();
+        public List<RDFolder> GetRecentAccessFolder(bool _) => Live.GetRecentAccessFolder();
+        public List<object> GetDocumentTemplateList(long targetFolderId, long templateFolderId, bool _) => Live.GetDocumentTemplateList(targetFolderId, templateFolderId);
+        public List<RDInbox> GetInbox(int offset, int length, bool _) => Live.GetInbox(offset, length);
 
         public RDQuerys.QueryResult GetQueryObject(string fId, string iId, int start, int count, bool thumbnail, bool includeSubFolder, string sortBy, bool sortAsc, string expression, bool _)
         {
-            var srv = Srv;
+            var srv = Live;
             return new RDQuerys(ref srv).GetQueryObject(fId, iId, start, count, thumbnail, includeSubFolder, sortBy, sortAsc, expression);
         }
 
         /// <summary>The folder a stored document is in.</summary>
-        public long GetDocFolder(long fileId) => Convert.ToInt64(Srv.GetDocumentById(fileId).ParentId);
+        public long GetDocFolder(long fileId) => Convert.ToInt64(Live.GetDocumentById(fileId).ParentId);
 
         /// <summary>The document number stored with a document, "" when it has none.</summary>
         public string GetDocNumberByFileId(long fileId, bool _) =>
-            Srv.GetDocumentById(fileId).Node.SelectSingleNode("RDProperties/@" + DocNoField)?.Value ?? "";
+            Live.GetDocumentById(fileId).Node.SelectSingleNode("RDProperties/@" + DocNoField)?.Value ?? "";
 
         /// <summary>The index value a document's number is kept under on the server.</summary>
         public const string DocNoField = "DocNo";
 
         /// <summary>The next document number, from the numbering rule the server's QR-code settings name.</summary>
-        public string nextID() => Srv.GetRuleNextValue(Convert.ToInt64(QrSetting("DocNoRuleId")));
+        public string nextID() => Live.GetRuleNextValue(Convert.ToInt64(QrSetting("DocNoRuleId")));
 
         /// <summary>Gives up the check-out of a document.</summary>
         public void UnlockDoc(int fileId, bool _ = false)
         {
-            var reply = Srv.DocumentsObj.Discard(fileId);
-            Srv.HandleResult(ref reply);
+            var reply = Live.DocumentsObj.Discard(fileId);
+            Live.HandleResult(ref reply);
         }
 
         public Bitmap GetQRcode(string code)
@@ -118,7 +121,7 @@ namespace SOLRIFEN.Interface
         string QrSetting(string key)
         {
             if (qrSetting == null || qrSetting.Count == 0)
-                qrSetting = Srv.GetQrCodeSetting();
+                qrSetting = Live.GetQrCodeSetting();
             return qrSetting.TryGetValue(key, out var value) ? value : "";
         }
     }

@@ -21,22 +21,6 @@ namespace CsParts.Tests
             base.Dispose();
         }
 
-        /// <summary>Answers the modal windows that open while an action runs, as a user would: each is handed to answer, which returns true once it is dealt with.</summary>
-        static List<string> Answering(Func<Form, bool> answer, Action action)
-        {
-            var seen = new List<string>();
-            var timer = new Timer { Interval = 100 };
-            timer.Tick += (s, e) =>
-            {
-                foreach (var form in Application.OpenForms.Cast<Form>().ToList())
-                    if (form.Modal && !seen.Contains(form.GetHashCode() + "") && answer(form))
-                        seen.Add(form.GetHashCode() + "");
-            };
-            timer.Start();
-            try { action(); } finally { timer.Stop(); }
-            return seen;
-        }
-
         static void Expand(TreeView tree, params string[] path)
         {
             var nodes = tree.Nodes;

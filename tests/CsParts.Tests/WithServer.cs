@@ -1,4 +1,5 @@
 using System;
+using System.Collections.Generic;
 using System.IO;
 using System.Linq;
 using System.Windows.Forms;
@@ -33,6 +34,22 @@ namespace CsParts.Tests
 
         protected static T[] All<T>(Control root) where T : Control =>
             root.Controls.Cast<Control>().SelectMany(c => (c is T t ? new[] { t } : new T[0]).Concat(All<T>(c))).ToArray();
+
+        /// <summary>Answers the modal windows that open while an action runs, as a user would: each is handed to answer, which returns true once it is dealt with.</summary>
+        protected static List<string> Answering(Func<Form, bool> answer, Action action)
+        {
+            var seen = new List<string>();
+            var timer = new Timer { Interval = 100 };
+            timer.Tick += (s, e) =>
+            {
+                foreach (var form in Application.OpenForms.Cast<Form>().ToList())
+                    if (form.Modal && !seen.Contains(form.GetHashCode() + "") && answer(form))
+                        seen.Add(form.GetHashCode() + "");
+            };
+            timer.Start();
+            try { action(); } finally { timer.Stop(); }
+            return seen;
+        }
 
         protected static Button ButtonOf(Control root, string text) => All<Button>(root).Single(b => b.Text == text);
 

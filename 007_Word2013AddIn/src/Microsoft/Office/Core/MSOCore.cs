@@ -15,7 +15,6 @@ namespace Microsoft.Office.Core
     [ComImport]
     [System.Reflection.DefaultMember("Value")]
     [Guid("2df8d04e-5bfa-101b-bde5-00aa0044de52")]
-    [TypeIdentifier]
     public interface DocumentProperty
     {
         /// <summary>
@@ -39,7 +38,6 @@ namespace Microsoft.Office.Core
     /// </summary>
     [ComImport]
     [Guid("2df8d04d-5bfa-101b-bde5-00aa0044de52")]
-    [TypeIdentifier]
     public interface DocumentProperties : IEnumerable
     {
         /// <summary>
@@ -66,7 +64,6 @@ namespace Microsoft.Office.Core
     /// Numbers match the Office enumeration; changing them would store properties with the wrong
     /// type.
     /// </summary>
-    [TypeIdentifier("2df8d04c-5bfa-101b-bde5-00aa0044de52", "Microsoft.Office.Core.MsoDocProperties")]
     public enum MsoDocProperties : int
     {
         msoPropertyTypeNumber = 1,

@@ -1,0 +1,57 @@
+// Stand-in for the Office Core library: the enums the add-ins use, and the document properties
+// that a stand-in document keeps while it is open (the interfaces are 007's MSOCore.cs).
+using System.Collections;
+using System.Collections.Generic;
+using System.Linq;
+
+namespace Microsoft.Office.Core
+{
+    public enum MsoTriState
+    {
+        msoTrue = -1,
+        msoFalse = 0,
+        msoCTrue = 1,
+    }
+
+    public enum RibbonControlSize
+    {
+        RibbonControlSizeRegular = 0,
+        RibbonControlSizeLarge = 1,
+    }
+}
+
+namespace Microsoft.Office.StandIn
+{
+    using Microsoft.Office.Core;
+
+    /// <summary>A document's custom properties, kept with the open document.</summary>
+    public class Properties : DocumentProperties
+    {
+        readonly List<Property> items = new List<Property>();
+
+        public IEnumerator GetEnumerator() => items.ToList().GetEnumerator();
+
+        public DocumentProperty this[object Index] =>
+            Index is string name ? items.FirstOrDefault(p => p.Name == name) ?? throw new System.ArgumentException("No property " + name)
+            : items[System.Convert.ToInt32(Index) - 1];
+
+        public DocumentProperty Add(string Name, bool LinkToContent, object Type, object Value, object LinkSource)
+        {
+            if (items.Any(p => p.Name == Name)) throw new System.ArgumentException("The property " + Name + " exists.");
+            var p = new Property(this) { Name = Name, Value = Value };
+            items.Add(p);
+            return p;
+        }
+
+        internal void Remove(Property p) => items.Remove(p);
+    }
+
+    public class Property : DocumentProperty
+    {
+        readonly Properties owner;
+        internal Property(Properties owner) { this.owner = owner; }
+        public void Delete() => owner.Remove(this);
+        public object Value { get; set; }
+        public string Name { get; set; }
+    }
+}
