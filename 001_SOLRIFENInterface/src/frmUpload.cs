@@ -84,6 +84,7 @@ namespace SOLRIFEN.Interface
         /// <summary>Shows the root folders again.</summary>
         public void RefreshFiles()
         {
+            tvFolders.SelectedNode = null;
             tvFolders.Nodes.Clear();
             Helper.GetDirectories(server.Srv.RootFolderList, tvFolders.Nodes.Add("Folders"));
             foreach (TreeNode root in tvFolders.Nodes[0].Nodes)

@@ -97,7 +97,7 @@ namespace CsParts.Tests
             Assert.Equal("URA000002", server.nextID());
             Assert.Equal(2, server.GetDocFolder(3));
             Assert.Equal("URA000100", server.GetDocNumberByFileId(3, false));
-            Assert.Equal("", server.GetDocNumberByFileId(4, false));
+            Assert.Equal("", server.GetDocNumberByFileId(6, false));
             Assert.Equal("55", server.QRCodeSize);
             Assert.Equal("[DOCNO]", server.placeHolderPattern);
             Assert.Equal(10.0, Convert.ToDouble(server.PreviewFileSizeLimit));

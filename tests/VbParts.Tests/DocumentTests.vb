@@ -95,7 +95,7 @@ Public Class DocumentTests
                                                                           End Sub)
         Assert.True(done.WaitOne(20000))
         Assert.Equal("", result)
-        Assert.Equal("Budget of project Alpha", IO.File.ReadAllText(path))
+        Assert.Equal("[Sheet1]" & vbLf & "A1=Budget of project Alpha" & vbLf & "B1=URA000200", IO.File.ReadAllText(path))
 
         Dim missing = srv.GetDocumentById(4)
         srv.DeleteDocument(4)
