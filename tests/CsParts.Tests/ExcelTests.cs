@@ -16,53 +16,29 @@ namespace CsParts.Tests
     /// The Excel add-in's jobs, run in the host's stand-in Excel against the server stand-in: ribbon
     /// clicks and workbook events, with the dialogs answered as a user would.
     /// </summary>
-    public class ExcelTests : WithServer
+    public class ExcelTests : OfficeTests
     {
         // VSTO starts an add-in once per process; the tests share it.
         static readonly Lazy<OfficeHost.Session> session = new Lazy<OfficeHost.Session>(() => new OfficeHost.Session("excel"));
         static ExcelApplication Excel => session.Value.Excel;
-        readonly string[] before;
         string History => Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Antelope", "history.txt");
 
         public ExcelTests()
         {
-            Directory.CreateDirectory(Helper.WorkingFolder);
-            before = Directory.GetFiles(Helper.WorkingFolder);
-            LoggedIn();
             _ = session.Value;
         }
 
-        public override void Dispose()
+        protected override void CloseAll()
         {
             foreach (var book in Excel.Books.ToList())
-                Answering(f => { if (f is frmPrompt) ButtonOf(f, "Close").PerformClick(); else f.Close(); return true; }, () => book.Close());
-            foreach (var f in Directory.GetFiles(Helper.WorkingFolder).Except(before))
-                File.Delete(f);
-            base.Dispose();
+                CloseKeeping(() => book.Close());
         }
 
         static void Click(string label) => session.Value.Button(label).PerformClick();
         static bool[] States() => new[] { "Create from Template", "Check Out", "Check In", "Save As", "Upload to eSOLRIFEN", "Doc. No.", "Excel Link" }.Select(l => session.Value.Button(l).Enabled).ToArray();
         static ExcelWorkbook Active => (ExcelWorkbook)Excel.ActiveWorkbook;
         static string Property(ExcelWorkbook book, string name) => book.Properties.Cast<Property>().FirstOrDefault(p => p.Name == name)?.Value as string;
-        static T Shown<T>() where T : Form => Application.OpenForms.OfType<T>().Last(f => f.Visible);
         static string Cell(ExcelWorkbook book, string address) => book.Active.Cells.TryGetValue(CellRange.Parse(address), out var v) ? v : null;
-
-        static void Pick(frmCheckOut form, string[] folders, string document)
-        {
-            var tree = All<TreeView>(form).Single();
-            var nodes = tree.Nodes;
-            foreach (var name in folders)
-            {
-                var node = nodes.Cast<TreeNode>().Single(n => n.Text == name);
-                node.Expand();
-                tree.SelectedNode = node;
-                nodes = node.Nodes;
-            }
-            var grid = All<DataGridView>(form).Single(g => g.Name == "dgvFiles");
-            grid.CurrentCell = grid.Rows.Cast<DataGridViewRow>().Single(r => (string)r.Cells["colName"].Value == document).Cells["colName"];
-            ButtonOf(form, "Open").PerformClick();
-        }
 
         ExcelWorkbook CheckOutBudget()
         {

@@ -15,57 +15,26 @@ namespace CsParts.Tests
     /// The Word add-in's jobs, run in the host's stand-in Word against the server stand-in: ribbon
     /// clicks and document events, with the dialogs answered as a user would.
     /// </summary>
-    public class WordTests : WithServer
+    public class WordTests : OfficeTests
     {
         // VSTO starts an add-in once per process; the tests share it.
         static readonly Lazy<OfficeHost.Session> session = new Lazy<OfficeHost.Session>(() => new OfficeHost.Session("word"));
         static WordApplication Word => session.Value.Word;
-        readonly string[] before;
-
         public WordTests()
         {
-            Directory.CreateDirectory(Helper.WorkingFolder);
-            before = Directory.GetFiles(Helper.WorkingFolder);
-            LoggedIn();
             _ = session.Value;
         }
 
-        public override void Dispose()
+        protected override void CloseAll()
         {
-            // the user closes what is left open, keeping each document
             foreach (var doc in Word.Docs.ToList())
-                Answering(f => { if (f is frmPrompt) ButtonOf(f, "Close").PerformClick(); else f.Close(); return true; }, () => doc.Close());
-            foreach (var f in Directory.GetFiles(Helper.WorkingFolder).Except(before))
-                File.Delete(f);
-            base.Dispose();
+                CloseKeeping(() => doc.Close());
         }
 
         static void Click(string label) => session.Value.Button(label).PerformClick();
         static bool[] States() => new[] { "Create from Template", "Check Out", "Check In", "Save As", "Upload to eSOLRIFEN", "Doc. No." }.Select(l => session.Value.Button(l).Enabled).ToArray();
         static WordDocument Active => (WordDocument)Word.ActiveDocument;
         static string Property(WordDocument doc, string name) => doc.Properties.Cast<Property>().FirstOrDefault(p => p.Name == name)?.Value as string;
-        static T Shown<T>() where T : Form => Application.OpenForms.OfType<T>().Last(f => f.Visible);
-
-        static void Pick(frmCheckOut form, string[] folders, string document)
-        {
-            var tree = All<TreeView>(form).Single();
-            if (folders != null)
-            {
-                var nodes = tree.Nodes;
-                foreach (var name in folders)
-                {
-                    var node = nodes.Cast<TreeNode>().Single(n => n.Text == name);
-                    node.Expand();
-                    tree.SelectedNode = node;
-                    nodes = node.Nodes;
-                }
-            }
-            else
-                tree.SelectedNode = tree.Nodes["Document Template"];
-            var grid = All<DataGridView>(form).Single(g => g.Name == "dgvFiles");
-            grid.CurrentCell = grid.Rows.Cast<DataGridViewRow>().Single(r => (string)r.Cells["colName"].Value == document).Cells["colName"];
-            ButtonOf(form, "Open").PerformClick();
-        }
 
         WordDocument CheckOutPlan()
         {
