@@ -111,7 +111,12 @@ namespace DocServer
                 SetProps(Obj(a.L("dId")), props);
                 return "";
             };
-            methods["CopyDocument"] = (s, a) => Obj(a.L("dId")) == null || Obj(a.L("newFolderId")) == null ? "Object not found." : (CopyTree(Obj(a.L("dId")), a.L("newFolderId")) == null ? "" : "");
+            methods["CopyDocument"] = (s, a) =>
+            {
+                if (Obj(a.L("dId")) == null || Obj(a.L("newFolderId")) == null) return "Object not found.";
+                CopyTree(Obj(a.L("dId")), a.L("newFolderId"));
+                return "";
+            };
             methods["Delete"] = (s, a) => Delete(a.L("dId") != 0 ? a.L("dId") : a.L("sId"));
             methods["GetRuleNextValue"] = (s, a) =>
             {

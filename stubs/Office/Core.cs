@@ -24,6 +24,28 @@ namespace Microsoft.Office.StandIn
 {
     using Microsoft.Office.Core;
 
+    /// <summary>The host's recent-file list, newest first; enumerated as a copy, so an entry may be deleted while it is walked.</summary>
+    public class RecentList : List<Recent>, Microsoft.Office.Interop.Word.RecentFiles
+    {
+        public void Opened(string path)
+        {
+            RemoveAll(r => r.FullName == path);
+            Insert(0, new Recent(this, path));
+        }
+
+        IEnumerator IEnumerable.GetEnumerator() => this.ToList().GetEnumerator();
+    }
+
+    public class Recent : Microsoft.Office.Interop.Word.RecentFile, Microsoft.Office.Interop.Excel.RecentFile
+    {
+        readonly RecentList list;
+        internal readonly string FullName;
+        internal Recent(RecentList list, string fullName) { this.list = list; FullName = fullName; }
+        public string Path => System.IO.Path.GetDirectoryName(FullName);
+        public string Name => System.IO.Path.GetFileName(FullName);
+        public void Delete() => list.Remove(this);
+    }
+
     /// <summary>A document's custom properties, kept with the open document.</summary>
     public class Properties : DocumentProperties
     {

@@ -150,7 +150,7 @@ namespace Microsoft.Office.StandIn.Excel
     public class ExcelApplication : Application, Workbooks
     {
         public readonly List<ExcelWorkbook> Books = new List<ExcelWorkbook>();
-        public readonly List<Recent> Recents = new List<Recent>();
+        public readonly RecentList Recents = new RecentList();
         ExcelWorkbook active;
 
         public Workbooks Workbooks => this;
@@ -159,7 +159,7 @@ namespace Microsoft.Office.StandIn.Excel
         public Range ActiveCell => active.Active.ActiveCell;
         public Range Cells => new CellRange(active.Active, 1, 1, int.MaxValue, int.MaxValue);
         public bool Interactive { get; set; } = true;
-        public IEnumerable RecentFiles => Recents.ToList();
+        public IEnumerable RecentFiles => Recents;
         public bool Visible { get; set; }
         public event AppEvents_WorkbookOpenEventHandler WorkbookOpen;
         public event AppEvents_WindowActivateEventHandler WindowActivate;
@@ -177,8 +177,7 @@ namespace Microsoft.Office.StandIn.Excel
             if (book == null)
             {
                 Books.Add(book = new ExcelWorkbook(this, path));
-                Recents.RemoveAll(r => r.FullName == path);
-                Recents.Insert(0, new Recent(this, path));
+                Recents.Opened(path);
                 WorkbookOpen?.Invoke(book);
             }
             Activate(book);
@@ -212,15 +211,6 @@ namespace Microsoft.Office.StandIn.Excel
             if (active == book) Activate(Books.LastOrDefault());
         }
 
-        public class Recent : RecentFile
-        {
-            readonly ExcelApplication app;
-            internal string FullName;
-            internal Recent(ExcelApplication app, string fullName) { this.app = app; FullName = fullName; }
-            public string Path => System.IO.Path.GetDirectoryName(FullName);
-            public string Name => System.IO.Path.GetFileName(FullName);
-            public void Delete() => app.Recents.Remove(this);
-        }
     }
 
     public class ExcelWorkbook : Workbook, Window

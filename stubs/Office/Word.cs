@@ -141,14 +141,14 @@ namespace Microsoft.Office.StandIn.Word
 {
     using Microsoft.Office.Interop.Word;
 
-    public class WordApplication : Application, Documents, RecentFiles
+    public class WordApplication : Application, Documents
     {
         public readonly List<WordDocument> Docs = new List<WordDocument>();
-        public readonly List<Recent> Recents = new List<Recent>();
+        public readonly RecentList Recents = new RecentList();
         WordDocument active;
 
         public Documents Documents => this;
-        public RecentFiles RecentFiles => this;
+        public RecentFiles RecentFiles => Recents;
         public Document ActiveDocument => active ?? throw new InvalidOperationException("No document is open.");
         public Selection Selection => (WordDocument)ActiveDocument;
         public bool Visible { get; set; }
@@ -166,8 +166,7 @@ namespace Microsoft.Office.StandIn.Word
             if (!System.IO.Path.IsPathRooted(path)) path = System.IO.Path.GetFullPath(path);
             var doc = Docs.FirstOrDefault(d => d.FullName == path) ?? new WordDocument(this, path);
             if (!Docs.Contains(doc)) Docs.Add(doc);
-            Recents.RemoveAll(r => r.FullName == path);
-            Recents.Insert(0, new Recent(this, path));
+            Recents.Opened(path);
             Activate(doc);
             return doc;
         }
@@ -199,15 +198,6 @@ namespace Microsoft.Office.StandIn.Word
             if (active == doc) Activate(Docs.LastOrDefault());
         }
 
-        public class Recent : RecentFile
-        {
-            readonly WordApplication app;
-            internal string FullName;
-            internal Recent(WordApplication app, string fullName) { this.app = app; FullName = fullName; }
-            public string Path => System.IO.Path.GetDirectoryName(FullName);
-            public string Name => System.IO.Path.GetFileName(FullName);
-            public void Delete() => app.Recents.Remove(this);
-        }
     }
 
     public class WordDocument : Document, Selection, Shapes
