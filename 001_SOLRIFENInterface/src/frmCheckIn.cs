@@ -12,7 +12,7 @@ namespace SOLRIFEN.Interface
     public class frmCheckIn : Form
     {
         readonly SOLRIFENServer server;
-        readonly Label lblFile = new Label { AutoSize = true, Dock = DockStyle.Top, Padding = new Padding(8) };
+        readonly Label lblFile = new Label { AutoSize = true, Padding = new Padding(8) };
 
         public string FileToUpload { get; set; }
         public Func<string> GeneratePdf { get; set; }
@@ -29,12 +29,14 @@ namespace SOLRIFEN.Interface
             StartPosition = FormStartPosition.CenterScreen;
             MinimizeBox = MaximizeBox = false;
             AutoSize = true;
+            AutoSizeMode = AutoSizeMode.GrowAndShrink;
             var checkIn = new Button { Text = "Check In", Name = "btnCheckIn", AutoSize = true };
             var cancel = new Button { Text = "Cancel", DialogResult = DialogResult.Cancel, AutoSize = true };
-            var buttons = new FlowLayoutPanel { AutoSize = true, Dock = DockStyle.Bottom };
+            var buttons = new FlowLayoutPanel { AutoSize = true };
             buttons.Controls.AddRange(new System.Windows.Forms.Control[] { checkIn, cancel });
-            Controls.Add(lblFile);
-            Controls.Add(buttons);
+            var body = new FlowLayoutPanel { AutoSize = true, FlowDirection = FlowDirection.TopDown };
+            body.Controls.AddRange(new System.Windows.Forms.Control[] { lblFile, buttons });
+            Controls.Add(body);
             CancelButton = cancel;
             checkIn.Click += (s, e) => CheckIn();
             Shown += (s, e) => lblFile.Text = $"Check in {Path.GetFileName(FileToUpload)} as a new version of document {FileId} (version {SOLRIFENVer})?";

@@ -77,11 +77,12 @@ namespace SOLRIFEN.Interface
             right.Controls.Add(dgvInbox);
             right.Controls.Add(lblPath);
             lblPath.Dock = DockStyle.Top;
-            var split = new SplitContainer { Dock = DockStyle.Fill, SplitterDistance = 260 };
+            var split = new SplitContainer { Dock = DockStyle.Fill };
             split.Panel1.Controls.Add(tvFolders);
             split.Panel2.Controls.Add(right);
             Controls.Add(split);
             Controls.Add(bottom);
+            split.SplitterDistance = 260;
 
             tvFolders.AfterExpand += (s, e) => Run(() => { if (e.Node.Tag is RDFolder) Helper.expand_node(tvFolders, e.Node, this.server); });
             tvFolders.AfterSelect += (s, e) => Run(() => ShowView(e.Node));

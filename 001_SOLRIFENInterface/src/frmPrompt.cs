@@ -30,15 +30,17 @@ namespace SOLRIFEN.Interface
             StartPosition = FormStartPosition.CenterScreen;
             MinimizeBox = MaximizeBox = false;
             AutoSize = true;
-            var buttons = new FlowLayoutPanel { AutoSize = true, Dock = DockStyle.Bottom };
+            AutoSizeMode = AutoSizeMode.GrowAndShrink;
+            var buttons = new FlowLayoutPanel { AutoSize = true, WrapContents = false };
             foreach (var action in Actions(mode))
             {
                 var button = new Button { Text = action == "CheckIn" ? "Check In" : action == "SaveAs" ? "Save As" : action, Name = "btn" + action, AutoSize = true };
                 button.Click += (s, e) => { result = action; DialogResult = action == "Cancel" ? DialogResult.Cancel : DialogResult.OK; };
                 buttons.Controls.Add(button);
             }
-            Controls.Add(new Label { Text = message, AutoSize = true, Dock = DockStyle.Top, Padding = new Padding(8) });
-            Controls.Add(buttons);
+            var body = new FlowLayoutPanel { AutoSize = true, FlowDirection = FlowDirection.TopDown };
+            body.Controls.AddRange(new System.Windows.Forms.Control[] { new Label { Text = message, AutoSize = true, Padding = new Padding(8) }, buttons });
+            Controls.Add(body);
             CancelButton = buttons.Controls.Cast<Button>().Last();
         }
     }

@@ -60,6 +60,7 @@ namespace CsParts.Tests
             var tree = All<TreeView>(form).Single();
             var grid = All<DataGridView>(form).Single(g => g.Name == "dgvFiles");
             Assert.Equal(new[] { "Alpha", "Plan.docx" }, grid.Rows.Cast<DataGridViewRow>().Select(r => (string)r.Cells["colName"].Value));
+            Assert.True(grid.Width > tree.Width, $"the file grid ({grid.Width} px) takes the room beside the tree ({tree.Width} px)");
 
             Expand(tree, "Folders", "Projects", "Alpha");
             Assert.Equal(new[] { "Plan.docx" }, grid.Rows.Cast<DataGridViewRow>().Select(r => (string)r.Cells["colName"].Value));
@@ -157,6 +158,8 @@ namespace CsParts.Tests
             using (var form = new frmCheckIn(server) { FileToUpload = file, GeneratePdf = () => pdf, FileId = "3", SOLRIFENVer = "1.0" })
             {
                 form.Show();
+                foreach (var button in All<Button>(form))
+                    AssertClickable(button);
                 ButtonOf(form, "Check In").PerformClick();
                 Assert.Equal(DialogResult.OK, form.DialogResult);
                 Assert.Equal("", form.FileToUpload);
@@ -217,6 +220,8 @@ namespace CsParts.Tests
             {
                 prompt.Show();
                 Assert.Equal(new[] { "Check In", "Save As", "Close", "Discard", "Cancel" }, All<Button>(prompt).Select(b => b.Text));
+                foreach (var button in All<Button>(prompt))
+                    AssertClickable(button);
                 ButtonOf(prompt, "Discard").PerformClick();
                 Assert.Equal("Discard", prompt.result);
             }

@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using System.Drawing;
 using System.IO;
 using System.Linq;
 using System.Windows.Forms;
@@ -52,6 +53,18 @@ namespace CsParts.Tests
         }
 
         protected static Button ButtonOf(Control root, string text) => All<Button>(root).Single(b => b.Text == text);
+
+        /// <summary>A mouse click on the middle of the control lands on it: it lies inside its window and nothing covers it.</summary>
+        protected static void AssertClickable(Control control)
+        {
+            Application.DoEvents();
+            var form = control.FindForm();
+            var point = control.PointToScreen(new Point(control.Width / 2, control.Height / 2));
+            Control at = form, next;
+            while ((next = at.GetChildAtPoint(at.PointToClient(point))) != null)
+                at = next;
+            Assert.True(at == control && form.ClientRectangle.Contains(form.PointToClient(point)), control.Text + " is covered by " + at.GetType().Name);
+        }
 
         /// <summary>Logs in as a user does: Setup, server address, name and password, Log in.</summary>
         protected SOLRIFENServer LoggedIn(string user = "admin", string password = "admin")
