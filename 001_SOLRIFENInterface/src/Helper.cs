@@ -36,10 +36,10 @@ namespace SOLRIFEN.Interface
 
         public static string WorkingFolder
         {
-            // The trailing backslash matters: GetFileInfo and isInSpecialFolder use StartsWith on
+            // The trailing separator matters: GetFileInfo and isInSpecialFolder use StartsWith on
             // this value, so without it a sibling folder whose name begins the same way would also
             // match.
-            get { return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), @"eSOLRIFEN Working\"); }
+            get { return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working" + Path.DirectorySeparatorChar); }
             
         }
 
@@ -992,7 +992,7 @@ namespace SOLRIFEN.Interface
 
         public static string GetSpecialFolder()
         {
-            return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), @"eSOLRIFEN Working\");
+            return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working" + Path.DirectorySeparatorChar);
         }
 
         public static bool getIDVersion(string file, out string fileID, out string version)
@@ -1088,7 +1088,7 @@ namespace SOLRIFEN.Interface
         /// </summary>
         public static bool isInSpecialFolder(string file)
         {
-            string specialPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), @"eSOLRIFEN Working\");
+            string specialPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working" + Path.DirectorySeparatorChar);
             if (file.StartsWith(specialPath))
                 return true;
             else if (file.StartsWith(Path.Combine(Path.GetTempPath(), "OfficePlugin")) && !file.StartsWith(Path.Combine(Path.GetTempPath(), "OfficePlugin", "New")))
@@ -1165,7 +1165,7 @@ namespace SOLRIFEN.Interface
 
                 bool SafeEnvironment = false;
 
-                string specialPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), @"eSOLRIFEN Working\");
+                string specialPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working" + Path.DirectorySeparatorChar);
                 if (path.StartsWith(specialPath))
                     SafeEnvironment = true;
 

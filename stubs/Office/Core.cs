@@ -24,6 +24,16 @@ namespace Microsoft.Office.StandIn
 {
     using Microsoft.Office.Core;
 
+    /// <summary>Calls into the add-in as Office does: what the add-in lets out is written to the console, and the application goes on.</summary>
+    public static class AddInCall
+    {
+        public static void Run(System.Action call)
+        {
+            try { call(); }
+            catch (System.Exception ex) { System.Console.Error.WriteLine("The add-in let out an exception: " + ex); }
+        }
+    }
+
     /// <summary>The host's recent-file list, newest first; enumerated as a copy, so an entry may be deleted while it is walked.</summary>
     public class RecentList : List<Recent>, Microsoft.Office.Interop.Word.RecentFiles
     {

@@ -178,7 +178,7 @@ namespace Microsoft.Office.StandIn.Excel
             {
                 Books.Add(book = new ExcelWorkbook(this, path));
                 Recents.Opened(path);
-                WorkbookOpen?.Invoke(book);
+                AddInCall.Run(() => WorkbookOpen?.Invoke(book));
             }
             Activate(book);
             return book;
@@ -188,20 +188,20 @@ namespace Microsoft.Office.StandIn.Excel
         public void Activate(ExcelWorkbook book)
         {
             active = book;
-            if (book != null) WindowActivate?.Invoke(book, book);
+            if (book != null) AddInCall.Run(() => WindowActivate?.Invoke(book, book));
         }
 
         internal bool BeforeSave(ExcelWorkbook book)
         {
             bool cancel = false;
-            WorkbookBeforeSave?.Invoke(book, false, ref cancel);
+            AddInCall.Run(() => WorkbookBeforeSave?.Invoke(book, false, ref cancel));
             return !cancel;
         }
 
         internal bool BeforeClose(ExcelWorkbook book)
         {
             bool cancel = false;
-            WorkbookBeforeClose?.Invoke(book, ref cancel);
+            AddInCall.Run(() => WorkbookBeforeClose?.Invoke(book, ref cancel));
             return !cancel;
         }
 

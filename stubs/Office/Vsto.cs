@@ -114,7 +114,7 @@ namespace Microsoft.Office.Tools.Ribbon
         public bool Enabled { get; set; } = true;
         public event RibbonControlEventHandler Click;
         /// <summary>The host's click.</summary>
-        public void PerformClick() => Click?.Invoke(this, new RibbonControlEventArgs());
+        public void PerformClick() => Microsoft.Office.StandIn.AddInCall.Run(() => Click?.Invoke(this, new RibbonControlEventArgs()));
     }
 
     public abstract class RibbonBase : RibbonComponent, IRibbonExtension, IDisposable
@@ -125,7 +125,7 @@ namespace Microsoft.Office.Tools.Ribbon
         public List<RibbonTab> Tabs { get; } = new List<RibbonTab>();
         public event RibbonUIEventHandler Load;
         /// <summary>The host raises Load once the ribbon is shown.</summary>
-        public void PerformLoad() => Load?.Invoke(this, new RibbonUIEventArgs());
+        public void PerformLoad() => Microsoft.Office.StandIn.AddInCall.Run(() => Load?.Invoke(this, new RibbonUIEventArgs()));
         protected virtual void Dispose(bool disposing) { }
         public void Dispose() => Dispose(true);
     }

@@ -175,20 +175,20 @@ namespace Microsoft.Office.StandIn.Word
         public void Activate(WordDocument doc)
         {
             active = doc;
-            DocumentChange?.Invoke();
+            AddInCall.Run(() => DocumentChange?.Invoke());
         }
 
         internal bool BeforeSave(WordDocument doc)
         {
             bool ui = false, cancel = false;
-            DocumentBeforeSave?.Invoke(doc, ref ui, ref cancel);
+            AddInCall.Run(() => DocumentBeforeSave?.Invoke(doc, ref ui, ref cancel));
             return !cancel;
         }
 
         internal bool BeforeClose(WordDocument doc)
         {
             bool cancel = false;
-            DocumentBeforeClose?.Invoke(doc, ref cancel);
+            AddInCall.Run(() => DocumentBeforeClose?.Invoke(doc, ref cancel));
             return !cancel;
         }
 

@@ -126,7 +126,8 @@ namespace CsParts.Tests
         {
             var book = CheckOutBudget();
             Click("Save As");
-            ButtonOf(Shown<frmUpload>(), "Upload").PerformClick();
+            SaveAsCopy("Budget copy.xlsx", () => book.Close());
+            Assert.Equal(Working("Budget copy.xlsx"), book.FullName);
             var id = Property(book, Helper.FileIDProperty);
             Assert.NotEqual("4", id);
             Assert.Equal("URA000001", Property(book, Helper.DocNoProperty));
@@ -196,7 +197,7 @@ namespace CsParts.Tests
         [Fact]
         public void E9_AWorkbookFromTheWorkingFolderGetsItsPropertiesWhenItsWindowComesUp()
         {
-            var path = Path.Combine(Helper.WorkingFolder, "Budget.xlsx");
+            var path = Working("Budget.xlsx");
             File.WriteAllLines(path, new[] { "[Sheet1]", "A1=Budget of project Alpha" });
             new LocalFileInfo { FileType = "d", Id = 3, Version = "1.0", CheckoutTime = DateTime.Now, ModifyTime = DateTime.Now }.Save(Path.ChangeExtension(path, ".txt"));
             var book = (ExcelWorkbook)Excel.Workbooks.Open(path);

@@ -3,6 +3,7 @@ using System.IO;
 using System.Linq;
 using System.Windows.Forms;
 using SOLRIFEN.Interface;
+using Xunit;
 
 namespace CsParts.Tests
 {
@@ -34,6 +35,20 @@ namespace CsParts.Tests
             foreach (var f in Directory.GetFiles(Helper.WorkingFolder).Except(before))
                 File.Delete(f);
             base.Dispose();
+        }
+
+        /// <summary>A file in the working folder, named as the user's file dialog names it.</summary>
+        protected static string Working(string name) => Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working", name);
+
+        /// <summary>Saves under a new name in the Save As dialog; then closing the copy, as a working document, brings the close prompt (answered Cancel).</summary>
+        protected static void SaveAsCopy(string name, Action close)
+        {
+            var upload = Shown<frmUpload>();
+            All<TextBox>(upload).Single(t => t.Name == "txtName").Text = name;
+            ButtonOf(upload, "Upload").PerformClick();
+            bool prompted = false;
+            Answering(f => { prompted |= f is frmPrompt; ButtonOf(f, "Cancel").PerformClick(); return true; }, close);
+            Assert.True(prompted, "closing the copy asks what to do with it");
         }
 
         protected static T Shown<T>() where T : Form => Application.OpenForms.OfType<T>().Last(f => f.Visible);

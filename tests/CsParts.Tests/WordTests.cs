@@ -123,7 +123,8 @@ namespace CsParts.Tests
         {
             var doc = CheckOutPlan();
             Click("Save As");
-            ButtonOf(Shown<frmUpload>(), "Upload").PerformClick();
+            SaveAsCopy("Plan copy.docx", () => doc.Close());
+            Assert.Equal(Working("Plan copy.docx"), doc.FullName);
             var id = Property(doc, Helper.FileIDProperty);
             Assert.NotEqual("3", id);
             Assert.Equal("URA000001", Property(doc, Helper.DocNoProperty));
@@ -201,7 +202,7 @@ namespace CsParts.Tests
         [Fact]
         public void W9_ADocumentFromTheWorkingFolderGetsItsPropertiesWhenItComesUp()
         {
-            var path = Path.Combine(Helper.WorkingFolder, "Plan.docx");
+            var path = Working("Plan by hand.docx");
             File.WriteAllText(path, "Plan of project Alpha");
             new LocalFileInfo { FileType = "d", Id = 3, Version = "1.0", CheckoutTime = DateTime.Now, ModifyTime = DateTime.Now }.Save(Path.ChangeExtension(path, ".txt"));
             var doc = (WordDocument)Word.Documents.Open(path);
@@ -212,7 +213,7 @@ namespace CsParts.Tests
 
             // a switch within a second of a close skips the format check, so the user takes a moment
             System.Threading.Thread.Sleep(1100);
-            var old = Path.Combine(Helper.WorkingFolder, "Old.doc");
+            var old = Working("Old.doc");
             File.WriteAllText(old, "An old document");
             Answering(f => { var yes = All<Button>(f).FirstOrDefault(b => b.Text.Replace("&", "") == "Yes"); yes?.PerformClick(); return yes != null; },
                 () => Word.Documents.Open(old));

@@ -1054,7 +1054,7 @@ namespace ExcelHelper
                 /*Only support .xls.*/
                 if (!Converting && Path.GetExtension(path) == ".xls")
                 {
-                    string path2 = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working\\");
+                    string path2 = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working" + Path.DirectorySeparatorChar);
                     if (doc.FullName.StartsWith(path2))
                     {
 
@@ -1227,7 +1227,7 @@ namespace ExcelHelper
         void SaveFileInfo(Microsoft.Office.Interop.Excel.Workbook doc, string checkoutDate = "")
         {
             UpdateProperty(doc);
-            string worker = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working\\");
+            string worker = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working" + Path.DirectorySeparatorChar);
 
             if (doc.FullName.StartsWith(worker))
             {

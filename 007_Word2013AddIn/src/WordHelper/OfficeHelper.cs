@@ -777,7 +777,7 @@ namespace WordHelper
                 {
                     if (Path.GetExtension(doc.FullName) == ".doc")
                     {
-                        String folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working\\");
+                        String folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working" + Path.DirectorySeparatorChar);
                         String oldFile = doc.FullName;
                         if (doc.FullName.StartsWith(folder))
                         {
@@ -938,7 +938,7 @@ namespace WordHelper
         {
             UpdateProperty(doc);
 
-            String folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working\\");
+            String folder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "eSOLRIFEN Working" + Path.DirectorySeparatorChar);
             if (doc.FullName.StartsWith(folder))
             {
                 LocalFileInfo fileInfo = new LocalFileInfo();
