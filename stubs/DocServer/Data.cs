@@ -95,7 +95,7 @@ namespace DocServer
                     Set(wi, kv.Key, kv.Value);
                 SetProps(wi, Paras(a.X("dataNode")));
                 var task = new XElement("RDInbox", new XAttribute("sId", nextId), new XAttribute("taskId", nextId++), new XAttribute("wiId", Id(wi)),
-                    new XAttribute("uId", (string)s.User.Attribute("uId")), new XAttribute("subject", (string)t.Attribute("objName")), new XAttribute("status", 1),
+                    new XAttribute("uId", (string)s.User.Attribute("uId")), new XAttribute("subject", (string)t.Attribute("objName")), new XAttribute("parentInstanceName", (string)wi.Attribute("objName")), new XAttribute("status", 1),
                     new XAttribute("startDate", DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")), new XAttribute("token", Guid.NewGuid().ToString("N")), new XAttribute("priority", a.L("priority")),
                     new XElement("Recipient", new XAttribute("witrId", nextId++), new XAttribute("userId", (string)s.User.Attribute("uId"))));
                 seed.Add(task);
@@ -183,7 +183,7 @@ namespace DocServer
                 var su = a.S("suId").Split('#');
                 var who = su[0] == "1" ? FindUserById(long.Parse(su[1])) : su[0] == "2" ? Seeded("Roles", "rId", long.Parse(su[1])) : Seeded("FunctionalLevels", "rflId", long.Parse(su[1]));
                 if (who == null) return Error("No such user, role or functional level.");
-                var list = Acl(a.L("sId"));
+                var list = OwnAcl(a.L("sId"));
                 ulong code = ulong.Parse((string)pl.Attribute("accessCode"));
                 var e = new XElement("RDACL", new XAttribute("aid", nextId++), new XAttribute("sId", a.L("sId")), new XAttribute("type", su[0]),
                     new XAttribute("uId", su[0] == "1" ? su[1] : "0"), new XAttribute("rId", su[0] == "2" ? su[1] : "0"), new XAttribute("rflId", a.L("rflId") != 0 ? a.L("rflId").ToString() : su[0] == "15" ? su[1] : "0"),
@@ -197,7 +197,7 @@ namespace DocServer
             };
             methods["RemoveACL"] = (s, a) =>
             {
-                var list = Acl(a.L("sId"));
+                var list = OwnAcl(a.L("sId"));
                 if (list.RemoveAll(e => (long)e.Attribute("aid") == a.L("aid")) == 0) return Error("Access entry not found.");
                 return new XElement("ACL", list.Select(e => new XElement(e)));
             };
@@ -208,7 +208,7 @@ namespace DocServer
                 Set(o, "isInherit", "false");
                 return Copy(o);
             };
-            methods["Purge"] = (s, a) => Objects.Remove(a.L("sId")) ? "" : "Object not found.";
+            methods["Purge"] = (s, a) => Objects.TryGetValue(a.L("sId"), out var o) && (string)o.Attribute("markDelete") == "true" && Objects.Remove(a.L("sId")) ? "" : "The object is not in the trash.";
             methods["Restore"] = (s, a) =>
             {
                 if (!Objects.TryGetValue(a.L("sId"), out var o) || (string)o.Attribute("markDelete") != "true") return "The object is not in the trash.";
@@ -267,13 +267,16 @@ namespace DocServer
             return string.Join("\\", names);
         }
 
-        /// <summary>An object's own access entries; one that has none inherits its folder's.</summary>
+        /// <summary>The access entries that hold for an object: its own; one that has none inherits its folder's.</summary>
         List<XElement> Acl(long id)
         {
             if (acls.TryGetValue(id, out var l)) return l;
             var o = Obj(id);
-            return o == null || Parent(o) == 0 ? (acls[id] = new List<XElement>()) : Acl(Parent(o));
+            return o == null || Parent(o) == 0 ? new List<XElement>() : Acl(Parent(o));
         }
+
+        /// <summary>The object's own access entries, where an entry added to it goes.</summary>
+        List<XElement> OwnAcl(long id) => acls.TryGetValue(id, out var l) ? l : acls[id] = new List<XElement>();
 
         /// <summary>The rights the session's user has on an object: its access entries for the user, or all rights where none names the user.</summary>
         string ActiveAccess(XElement o)

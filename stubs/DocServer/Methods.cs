@@ -16,9 +16,9 @@ namespace DocServer
             methods["LoginWithDetail"] = (s, a) => new[] { new XElement("Msg", Login(s, a.S("username"), a.S("password"), a.L("domain"))), new XElement("NotificationMsg", "") };
             methods["GetAllDomains"] = (s, a) =>
             {
-                // A domain with no address of its own signs in at this server.
+                // A domain with no address of its own signs in at this server, under its id.
                 var r = List("Domains", seed.Element("Domains").Elements());
-                foreach (var d in r.Elements().Where(d => (string)d.Attribute("ouPath") == "")) Set(d, "ouPath", url);
+                foreach (var d in r.Elements().Where(d => (string)d.Attribute("ouPath") == "")) Set(d, "ouPath", url + "domain" + (string)d.Attribute("id") + "/");
                 return r;
             };
             methods["LoginSSO"] = (s, a) => LogIn(s, seed.Element("Users").Elements().FirstOrDefault(u => (string)u.Attribute("sso") == "true"), "No single sign-on user.");

@@ -19,7 +19,7 @@ namespace DocServer
         {
             auditLog.Add(new XElement("RDAuditLog", new XAttribute("sId", Id(o)), o.Attribute("objName"), new XAttribute("logType", type), new XAttribute("logIp", "127.0.0.1"),
                 new XAttribute("originalValue", original), new XAttribute("newValue", value), new XAttribute("targetPath", PathOf(o)),
-                new XAttribute("authorizedBy", (string)current?.User?.Attribute("objName") ?? ""), new XAttribute("oFid", oFid), new XAttribute("nFid", nFid),
+                new XAttribute("authorizedBy", (string)current?.User?.Attribute("uId") ?? "0"), new XAttribute("oFid", oFid), new XAttribute("nFid", nFid),
                 new XAttribute("rootId", (string)o.Attribute("rootId") ?? "0"), new XAttribute("createDate", DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss"))));
         }
 
@@ -90,7 +90,7 @@ namespace DocServer
                 if (r.Name != "Error") MailProps(Obj(a.L("dId")), a.X("mailProp"));
                 return r.Name == "Error" ? r : Copy(Obj(a.L("dId")));
             };
-            methods["GetMailIDs"] = (s, a) => new XElement("Mails", Mails().Where(m => DateTime.Parse((string)m.Attribute("createDate")) >= DateTime.Parse(a.S("dateAfter")))
+            methods["GetMailIDs"] = (s, a) => new XElement("Mails", Mails().Where(m => Visible(s, m) && DateTime.Parse((string)m.Attribute("createDate")) >= DateTime.Parse(a.S("dateAfter")))
                 .Select(m => new XElement("Mail", new XAttribute("Id", (string)m.Attribute("mailCode")), new XAttribute("conversationId", (string)m.Attribute("conversationId") ?? ""),
                     new XAttribute("IsUnderPersonal", UnderPersonal(s, m) ? "true" : "false"), new XAttribute("DelegateStatus", (string)m.Attribute("delegateStatus") ?? ""))));
             methods["CheckMailIsExists"] = (s, a) => new XElement("Result", MailInfo(s, a.S("mailId")));
@@ -145,6 +145,14 @@ namespace DocServer
         static void Block(Session s, XElement share) => Set(share, "blockedBy", ((string)share.Attribute("blockedBy") + "," + (string)s.User.Attribute("uId")).Trim(','));
 
         IEnumerable<XElement> Mails() => Objects.Values.Where(o => o.Name == "RDDocument" && (string)o.Attribute("mailCode") != null && (string)o.Attribute("markDelete") != "true");
+
+        /// <summary>What the session's user may see: nothing inside another user's personal folder.</summary>
+        bool Visible(Session s, XElement o)
+        {
+            for (var p = Obj(Parent(o)); p != null; p = Obj(Parent(p)))
+                if (p.Attribute("uId") != null && (string)p.Attribute("uId") != (string)s.User.Attribute("uId")) return false;
+            return true;
+        }
 
         bool UnderPersonal(Session s, XElement o)
         {

@@ -149,6 +149,11 @@ namespace DocServer
             var parent = Obj(parentId);
             var o = new XElement(kind, new XAttribute("sId", nextId++), new XAttribute("objName", name), new XAttribute("objDesc", desc ?? ""),
                 new XAttribute("parentId", parentId), new XAttribute("rootId", (long?)parent?.Attribute("rootId") ?? 0));
+            if (current?.User is XElement user)
+            {
+                Set(o, "ownerId", (string)user.Attribute("uId"));
+                Set(o, "ownerObjName", (string)user.Attribute("uId") + "," + (string)user.Attribute("objName"));
+            }
             Defaults(o);
             Objects[Id(o)] = o;
             Log(kind == "RDFolder" ? 8 : 12, o, parentId, parentId);
@@ -290,7 +295,7 @@ namespace DocServer
             string Fail(string why) => "Error getting the file: " + why;
             string file = null, error = null;
             if (path.EndsWith("jwtlogin.aspx"))
-                return Encoding.UTF8.GetBytes(JwtLogin(form["jwt"] ?? ""));
+                return Encoding.UTF8.GetBytes(JwtLogin(form["jwt"] ?? "", long.TryParse(Regex.Match(path, @"domain(\d+)/").Groups[1].Value, out var domain) ? domain : 0));
             if (path.EndsWith("antelopedesktop/Update.txt"))
                 return Encoding.UTF8.GetBytes((string)seed.Element("UpdateText") ?? "");
             if (path.Contains("antelopedesktop/banner/"))
@@ -315,7 +320,8 @@ namespace DocServer
             return error != null ? Encoding.UTF8.GetBytes(Fail(error)) : File.ReadAllBytes(file);
         }
 
-        string JwtLogin(string jwt)
+        /// <summary>A token's user, if the user belongs to the domain it was sent to, gets a one-time passcode.</summary>
+        string JwtLogin(string jwt, long domain)
         {
             var parts = jwt.Split('.');
             if (parts.Length < 2) return "Error: invalid token";
@@ -323,7 +329,7 @@ namespace DocServer
             payload = Encoding.UTF8.GetString(Convert.FromBase64String(payload.PadRight(payload.Length + (4 - payload.Length % 4) % 4, '=')));
             var sub = Regex.Match(payload, "\"sub\"\\s*:\\s*\"([^\"]*)\"").Groups[1].Value;
             var user = FindUser(sub);
-            return user == null ? "Error: unknown user" : Passcode(user);
+            return user == null || ((long?)user.Attribute("domain") ?? 0) != domain ? "Error: unknown user" : Passcode(user);
         }
 
         string Passcode(XElement user)

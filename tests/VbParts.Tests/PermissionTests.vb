@@ -33,6 +33,8 @@ Public Class PermissionTests
         Assert.Throws(Of Exception)(Function() srv.GetDocumentById(6))
         Assert.Equal("", srv.RestoreObject(6))
         Assert.Equal("Notes.docx", srv.GetDocumentById(6).Name)
+        Assert.Equal("The object is not in the trash.", srv.PurgeObject(6))
+        srv.DeleteObject(6)
         Assert.Equal("", srv.PurgeObject(6))
         Assert.Equal("The object is not in the trash.", srv.RestoreObject(6))
     End Sub

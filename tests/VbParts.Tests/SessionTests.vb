@@ -42,11 +42,14 @@ Public Class SessionTests
         Assert.Equal("", restored.RestoreSession(sso.GetSessionPasscode()))
         Assert.Equal("alice", restored.LoginUser.Name)
 
-        Dim payload = Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("{""sub"":""admin""}")).TrimEnd("="c)
+        Dim payload = Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("{""sub"":""bob""}")).TrimEnd("="c)
         Dim jwt As New RDServer(Server.Url)
         Assert.Equal("Invalid domain id!", jwt.LoginWithJWT("x." & payload & ".y", 0))
         Assert.Equal("", jwt.LoginWithJWT("x." & payload & ".y", 2))
-        Assert.Equal("admin", jwt.LoginUser.Name)
+        Assert.Equal("bob", jwt.LoginUser.Name)
+        ' admin is of the local domain, not of the one the token is sent to
+        Dim other = Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("{""sub"":""admin""}")).TrimEnd("="c)
+        Assert.StartsWith("Error", New RDServer(Server.Url).LoginWithJWT("x." & other & ".y", 2))
         Assert.StartsWith("Error", New RDServer(Server.Url).LoginWithJWT("x.e30.y", 2))
     End Sub
 End Class

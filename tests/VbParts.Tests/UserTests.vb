@@ -7,7 +7,7 @@ Public Class UserTests
     <Fact>
     Public Sub UsersRolesAndFunctionalLevelsAreReadAndCreated()
         Dim srv = LoggedIn()
-        Assert.Equal({"admin", "alice"}, srv.GetAllUsers().Select(Function(u) u.Name))
+        Assert.Equal({"admin", "alice", "bob"}, srv.GetAllUsers().Select(Function(u) u.Name))
         Dim alice = srv.GetUserByName("alice")
         Assert.Equal("2", alice.Id)
         Assert.Equal("alice@example.org", srv.GetUserById(2).Email)
