@@ -1,5 +1,5 @@
 // Stand-in for the Office Core library: the enums the add-ins use, and the document properties
-// that a stand-in document keeps while it is open (the interfaces are 007's MSOCore.cs).
+// that a stand-in document keeps and saves with its file (the interfaces are 007's MSOCore.cs).
 using System.Collections;
 using System.Collections.Generic;
 using System.Linq;
@@ -56,10 +56,21 @@ namespace Microsoft.Office.StandIn
         public void Delete() => list.Remove(this);
     }
 
-    /// <summary>A document's custom properties, kept with the open document.</summary>
+    /// <summary>A document's custom properties, kept with the open document and saved at the head of its file as "property:name=value" lines.</summary>
     public class Properties : DocumentProperties
     {
         readonly List<Property> items = new List<Property>();
+
+        /// <summary>Takes a saved "property:name=value" line; false for any other line.</summary>
+        internal bool Read(string line)
+        {
+            if (!line.StartsWith("property:") || !line.Contains("=")) return false;
+            var at = line.IndexOf('=');
+            Add(line.Substring(9, at - 9), false, MsoDocProperties.msoPropertyTypeString, line.Substring(at + 1), null);
+            return true;
+        }
+
+        internal IEnumerable<string> Lines => items.Select(p => "property:" + p.Name + "=" + p.Value);
 
         public IEnumerator GetEnumerator() => items.ToList().GetEnumerator();
 

@@ -4,8 +4,9 @@
 //   A1=Budget         a cell and its value
 //   protected         the sheet's contents are protected
 //   link=<path>       (before any sheet) an external workbook the cells link to
-// Find/Replace work on the cells, SaveAs and ExportAsFixedFormat write files; pictures and custom
-// properties live with the open workbook.
+//   property:Name=v   (before any sheet) a custom property
+// Find/Replace work on the cells, SaveAs and ExportAsFixedFormat write files; pictures live with
+// the open workbook.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -233,6 +234,7 @@ namespace Microsoft.Office.StandIn.Excel
             {
                 if (line.StartsWith("[") && line.EndsWith("]")) Sheets.Add(sheet = new Sheet(this, line.Substring(1, line.Length - 2)));
                 else if (line.StartsWith("link=") && sheet == null) Links.Add(line.Substring(5));
+                else if (sheet == null && Properties.Read(line)) { }
                 else if (line == "protected" && sheet != null) sheet.Protected = true;
                 else if (line.Contains("="))
                 {
@@ -260,7 +262,7 @@ namespace Microsoft.Office.StandIn.Excel
         public XlUpdateLinks UpdateLinks { get; set; }
 
         void Write(string path) =>
-            File.WriteAllLines(path, Links.Select(l => "link=" + l).Concat(Sheets.SelectMany(s => new[] { "[" + s.Name + "]" }
+            File.WriteAllLines(path, Properties.Lines.Concat(Links.Select(l => "link=" + l)).Concat(Sheets.SelectMany(s => new[] { "[" + s.Name + "]" }
                 .Concat(s.Protected ? new[] { "protected" } : new string[0])
                 .Concat(s.Cells.OrderBy(c => c.Key.row).ThenBy(c => c.Key.col).Select(c => CellRange.Address(c.Key.row, c.Key.col) + "=" + c.Value)))));
 

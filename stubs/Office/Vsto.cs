@@ -6,26 +6,22 @@ using System.Collections.Generic;
 
 namespace Microsoft.VisualStudio.Tools.Applications.Runtime
 {
-    /// <summary>Where the host's start-up of an add-in begins.</summary>
-    public interface IAddInEntryPoint
-    {
-        void StartUp();
-        void ShutDown();
-    }
+    // The add-ins name this namespace in a using directive and use none of its types; a namespace
+    // exists only while a type is declared in it.
+    static class NamespaceOfTheRuntime { }
 }
 
 namespace Microsoft.Office.Tools
 {
     using Microsoft.Office.Tools.Ribbon;
 
-    public abstract class AddInBase : Microsoft.VisualStudio.Tools.Applications.Runtime.IAddInEntryPoint
+    public abstract class AddInBase
     {
         readonly IServiceProvider host;
 
         protected AddInBase(IServiceProvider host) { this.host = host; }
 
         public event EventHandler Startup;
-        public event EventHandler Shutdown;
 
         /// <summary>The host's object for a type, such as its Application.</summary>
         protected T GetHostItem<T>(Type type, string cookie) => (T)host.GetService(type);
@@ -41,9 +37,6 @@ namespace Microsoft.Office.Tools
             Startup?.Invoke(this, EventArgs.Empty);
             return ribbons;
         }
-
-        void Microsoft.VisualStudio.Tools.Applications.Runtime.IAddInEntryPoint.StartUp() => Start();
-        public void ShutDown() => Shutdown?.Invoke(this, EventArgs.Empty);
     }
 }
 

@@ -1,8 +1,8 @@
 // Stand-in for Word's object model (Microsoft.Office.Interop.Word): the members the Word add-in
 // uses, and a plain implementation. A document is a plain text file: Open reads it, Save and
 // SaveAs2 write it (SaveAs2 in the PDF format writes a preview file and leaves the document as it
-// is), Find/Replace and TypeText work on its text; its pictures, places and custom properties
-// live with the open document.
+// is), Find/Replace and TypeText work on its text; custom properties are saved at the head of the
+// file as "property:name=value" lines; its pictures and places live with the open document.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -102,7 +102,6 @@ namespace Microsoft.Office.Interop.Word
     public interface Shapes : IEnumerable
     {
         int Count { get; }
-        Shape Item(ref object Index);
         Shape AddPicture(string FileName, object LinkToFile = null, object SaveWithDocument = null, object Left = null, object Top = null,
             object Width = null, object Height = null, object Anchor = null);
     }
@@ -203,16 +202,26 @@ namespace Microsoft.Office.StandIn.Word
     public class WordDocument : Document, Selection, Shapes
     {
         readonly WordApplication app;
-        public string Text;
         public readonly List<Picture> Pictures = new List<Picture>();
         public readonly Properties Properties = new Properties();
+        string text;
         int selStart, selEnd;
+
+        /// <summary>The document's text; the selection stays within it.</summary>
+        public string Text
+        {
+            get => text;
+            set { text = value; selStart = Math.Min(selStart, text.Length); selEnd = Math.Min(selEnd, text.Length); }
+        }
 
         public WordDocument(WordApplication app, string path)
         {
             this.app = app;
             FullName = path;
-            Text = File.ReadAllText(path);
+            var content = File.ReadAllText(path);
+            for (int nl; content.StartsWith("property:") && (nl = content.IndexOf('\n')) > 0 && Properties.Read(content.Substring(0, nl).TrimEnd('\r'));)
+                content = content.Substring(nl + 1);
+            Text = content;
             ReadOnly = (File.GetAttributes(path) & FileAttributes.ReadOnly) != 0;
             Saved = true;
         }
@@ -232,9 +241,11 @@ namespace Microsoft.Office.StandIn.Word
         public void Save()
         {
             if (!app.BeforeSave(this)) return;
-            File.WriteAllText(FullName, Text);
+            Write();
             Saved = true;
         }
+
+        void Write() => File.WriteAllText(FullName, string.Concat(Properties.Lines.Select(l => l + "\n")) + Text);
 
         public void SaveAs2(object FileName = null, object FileFormat = null, object LockComments = null, object Password = null, object AddToRecentFiles = null,
             object WritePassword = null, object ReadOnlyRecommended = null, object EmbedTrueTypeFonts = null, object SaveNativePictureFormat = null,
@@ -248,7 +259,7 @@ namespace Microsoft.Office.StandIn.Word
                 return;
             }
             FullName = System.IO.Path.IsPathRooted(path) ? path : System.IO.Path.GetFullPath(path);
-            File.WriteAllText(FullName, Text);
+            Write();
             Saved = true;
         }
 
@@ -285,12 +296,12 @@ namespace Microsoft.Office.StandIn.Word
             return new TextRange(this, at, at);
         }
 
-        internal void Select(int start, int end) { selStart = start; selEnd = end; }
+        /// <summary>Selects from start to end, as the user's caret does; within the text.</summary>
+        public void Select(int start, int end) { selStart = Math.Min(start, Text.Length); selEnd = Math.Min(Math.Max(end, start), Text.Length); }
 
         // ---- the pictures ----
         int Shapes.Count => Pictures.Count;
         IEnumerator IEnumerable.GetEnumerator() => Pictures.ToList().GetEnumerator();
-        Shape Shapes.Item(ref object Index) => Index is string name ? Pictures.First(p => p.Name == name) : Pictures[Convert.ToInt32(Index) - 1];
 
         Shape Shapes.AddPicture(string FileName, object LinkToFile, object SaveWithDocument, object Left, object Top, object Width, object Height, object Anchor)
         {

@@ -62,7 +62,7 @@ namespace OfficeHost
         readonly Label lblPictures = new Label { Dock = DockStyle.Bottom, AutoSize = true };
         readonly TextBox txtCell = new TextBox { Width = 60, Text = "A1" };
         bool refreshing;
-        string shownText;
+        string shownText, listed;
 
         HostWindow(Session session)
         {
@@ -98,7 +98,10 @@ namespace OfficeHost
                 if (refreshing || lstDocuments.SelectedItem == null || lstDocuments.SelectedItem == Active) return;
                 if (lstDocuments.SelectedItem is WordDocument d) session.Word.Activate(d); else session.Excel.Activate((ExcelWorkbook)lstDocuments.SelectedItem);
             };
-            txtText.TextChanged += (s, e) => { if (!refreshing && Active != null && txtText.Text != shownText) SetText(shownText = txtText.Text); };
+            // what the user types goes to the document; the box is rewritten only when the document changes otherwise
+            txtText.TextChanged += (s, e) => { if (!refreshing && Active != null && txtText.Text != shownText) { SetText(txtText.Text); shownText = GetText(); } };
+            txtText.KeyUp += (s, e) => HandCaret();
+            txtText.MouseUp += (s, e) => HandCaret();
             var timer = new Timer { Interval = 300 };
             timer.Tick += (s, e) => ShowState(ribbon);
             timer.Start();
@@ -125,6 +128,12 @@ namespace OfficeHost
             ((ExcelWorkbook)Active).Saved = false;
         }
 
+        /// <summary>The document's selection follows the caret.</summary>
+        void HandCaret()
+        {
+            if (Active is WordDocument d) d.Select(txtText.SelectionStart, txtText.SelectionStart + txtText.SelectionLength);
+        }
+
         void OpenFile()
         {
             using (var dialog = new OpenFileDialog())
@@ -138,14 +147,20 @@ namespace OfficeHost
             refreshing = true;
             foreach (Button b in ribbon.Controls)
                 b.Enabled = ((RibbonButton)b.Tag).Enabled;
-            if (!lstDocuments.Items.Cast<object>().SequenceEqual(Documents.Cast<object>()))
+            var names = string.Join("\n", Documents.Cast<object>().Select(lstDocuments.GetItemText));
+            if (!lstDocuments.Items.Cast<object>().SequenceEqual(Documents.Cast<object>()) || names != listed)
             {
+                listed = names;
                 lstDocuments.Items.Clear();
                 lstDocuments.Items.AddRange(Documents.Cast<object>().ToArray());
             }
             lstDocuments.SelectedItem = Active;
             if (shownText != GetText())
+            {
+                int caret = txtText.SelectionStart;
                 txtText.Text = shownText = GetText();
+                txtText.SelectionStart = Math.Min(caret, txtText.TextLength);
+            }
             var pictures = Active is WordDocument d ? d.Pictures.Select(p => $"[picture {p.Name} {p.Width}x{p.Height} at {p.Left},{p.Top}]")
                 : Active is ExcelWorkbook w ? w.Active.Pictures.Select(p => $"[picture {p.Name} {p.Width}x{p.Height} at {p.Left},{p.Top}]") : Enumerable.Empty<string>();
             lblPictures.Text = string.Join("  ", pictures) + (Active is ExcelWorkbook wb ? "   active cell " + CellRange.Address(wb.Active.Selected.row, wb.Active.Selected.col) : "");

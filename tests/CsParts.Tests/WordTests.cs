@@ -115,7 +115,7 @@ namespace CsParts.Tests
             Assert.False(plan.isCheckedOut);
             var back = Path.Combine(Home, "back.docx");
             plan.SaveFileAs(back);
-            Assert.Equal("Plan of project Alpha, revised", File.ReadAllText(back));
+            Assert.Equal("Plan of project Alpha, revised", new WordDocument(Word, back).Text);
         }
 
         [Fact]
@@ -149,7 +149,7 @@ namespace CsParts.Tests
             var stored = server.Srv.GetFolderById(5).GetChildDocumentByName("Letter.docx");
             var back = Path.Combine(Home, "back.docx");
             stored.SaveFileAs(back);
-            Assert.Equal("Dear reader, URA000001", File.ReadAllText(back));
+            Assert.Equal("Dear reader, URA000001", new WordDocument(Word, back).Text);
             Assert.Equal("URA000001", server.GetDocNumberByFileId(Convert.ToInt64(stored.Id), false));
         }
 
