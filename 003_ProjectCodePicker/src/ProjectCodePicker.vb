@@ -258,7 +258,13 @@ Public Class ProjectCodePicker
         Next
         Me.TextBox1.Text = String.Join(";", Me.Selects.Where(Function(pair) pair.Value).Select(Function(pair) pair.Key))
         If IsFilter Then
-            RebuildList()
+            ' Rebuilt once the ListView has finished the selection change that led here; Mono's
+            ' ListView goes on using the clicked item afterwards.
+            BeginInvoke(New MethodInvoker(Sub()
+                                              refreshing = True
+                                              RebuildList()
+                                              refreshing = False
+                                          End Sub))
             IsFilter = False
         End If
 

@@ -93,7 +93,7 @@ Public Class PopupSelector
         ElseIf e.ColumnIndex <> SelectorGridView.Columns("Selector").Index AndAlso e.RowIndex = 0 Then
             ' EditMode is EditProgrammatically, so editing only starts here, in the filter row.
             ' Black replaces the blue placeholder colour while the user types.
-            SelectorGridView.CurrentCell = SelectorGridView.SelectedCells.Item(0)
+            SelectorGridView.CurrentCell = SelectorGridView.Rows(e.RowIndex).Cells(e.ColumnIndex)
             SelectorGridView.CurrentCell.Style.ForeColor = Color.Black
             SelectorGridView.BeginEdit(True)
         End If
@@ -163,6 +163,12 @@ Public Class PopupSelector
         _SelectedRow.Clear()
         Dim val As String = SelectorGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString()
         _filterValues(e.ColumnIndex - 1) = val
+        ' The items are reloaded once the grid has finished committing the edit that raised this
+        ' event; Mono's grid goes on with its own rows afterwards.
+        BeginInvoke(New MethodInvoker(AddressOf ApplyFilter))
+    End Sub
+
+    Private Sub ApplyFilter()
         If IsFiltered() Then
             _expStr = "<Expression>"
             For i As Integer = 0 To _filterFields.Count - 1

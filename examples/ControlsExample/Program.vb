@@ -25,7 +25,7 @@ Public Class ExampleForm
         Text = "Controls example"
         Size = New Size(760, 560)
 
-        Dim picker As New ProjectCodePicker.ProjectCodePicker With {.Dock = DockStyle.Top}
+        Dim picker As New ProjectCodePicker.ProjectCodePicker With {.Dock = DockStyle.Top, .DropDownHeight = 130}
         picker.AddItems(New List(Of String) From {"P-100", "P-200", "P-300", "Q-400", "N/A"})
 
         Dim grid As New SOLRIFEN.Interface.Control.SafeDataGridView With {.Dock = DockStyle.Fill}

@@ -34,8 +34,15 @@ Public Class PopupSelectorTests
             Press(f, "btnPrevious")
             Assert.Equal({"P-100", "P-200"}, Codes(f))
 
-            Grid(f).Rows(0).Cells("Code").Value = "Q"
+            ' the user clicks the Code filter cell (Mono raises the click before it selects the cell),
+            ' types Q and presses Enter, which commits the edit and moves down a row
+            ClickCell(f, 1, 0)
+            Grid(f).EditingControl.Text = "Q"
+            Grid(f).EndEdit()
+            Grid(f).CurrentCell = Grid(f).Rows(1).Cells(1)
+            Application.DoEvents()
             Assert.Equal({"Q-400", "Q-500"}, Codes(f))
+            Assert.Equal({"Clear", "Q-400", "Q-500"}, Grid(f).Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(If(r.Index = 0, r.Cells(0).Value, r.Cells("Code").Value))))
             ClickCell(f, 0, 0)
             Assert.Equal({"P-100", "P-200"}, Codes(f))
         End Using

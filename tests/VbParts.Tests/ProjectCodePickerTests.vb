@@ -42,6 +42,16 @@ Public Class ProjectCodePickerTests
     End Sub
 
     <Fact>
+    Public Sub AClickOnAFilteredRowChecksItAndTheFullListComesBack()
+        Type("a2")
+        ' a click on the row's text: the ListView selects the item, as Mono's does on a mouse down
+        _picker.FindItem("A200").Selected = True
+        Application.DoEvents()
+        Assert.Equal("A200", _picker.Text)
+        Assert.Equal({"A100", "A200", "B100", "N/A"}, Shown())
+    End Sub
+
+    <Fact>
     Public Sub NotApplicableShutsOutTheOtherCodes()
         _picker.FindItem("A100").Checked = True
         _picker.FindItem("B100").Checked = True
