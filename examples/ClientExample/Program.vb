@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The client library in use: ClientExample serverUrl user password folder
-''' logs in, lists the root folders, uploads a 1.5 MiB file (sent in chunks) into the folder, lists
-''' the folder's documents and downloads the file back.
+''' logs in, lists the root folders, uploads a 1.5 MiB file into the folder in one call, lists the
+''' folder's documents and downloads the file back.
 ''' </summary>
 Module Program
     Function Main(args As String()) As Integer
