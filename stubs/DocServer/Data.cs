@@ -208,10 +208,10 @@ namespace DocServer
                 Set(o, "isInherit", "false");
                 return Copy(o);
             };
-            methods["Purge"] = (s, a) => Objects.TryGetValue(a.L("sId"), out var o) && (string)o.Attribute("markDelete") == "true" && Objects.Remove(a.L("sId")) ? "" : "The object is not in the trash.";
+            methods["Purge"] = (s, a) => Trashed(a.L("sId")) != null && Objects.Remove(a.L("sId")) ? "" : "The object is not in the trash.";
             methods["Restore"] = (s, a) =>
             {
-                if (!Objects.TryGetValue(a.L("sId"), out var o) || (string)o.Attribute("markDelete") != "true") return "The object is not in the trash.";
+                if (!(Trashed(a.L("sId")) is XElement o)) return "The object is not in the trash.";
                 Set(o, "markDelete", "false");
                 return "";
             };
@@ -260,12 +260,16 @@ namespace DocServer
 
         IEnumerable<XElement> Favorites(XElement user) => ((string)user.Attribute("favorites") ?? "").Split(',').Where(x => x != "").Select(x => Obj(long.Parse(x))).Where(o => o != null);
 
-        string PathOf(XElement o)
+        string PathOf(XElement o) => string.Join("\\", Ancestors(o).Reverse().Select(p => (string)p.Attribute("objName")));
+
+        /// <summary>The folders above an object, its own folder first.</summary>
+        IEnumerable<XElement> Ancestors(XElement o)
         {
-            var names = new List<string>();
-            for (var p = Obj(Parent(o)); p != null; p = Obj(Parent(p))) names.Insert(0, (string)p.Attribute("objName"));
-            return string.Join("\\", names);
+            for (var p = Obj(Parent(o)); p != null; p = Obj(Parent(p))) yield return p;
         }
+
+        /// <summary>An object in the trash; null for any other id.</summary>
+        XElement Trashed(long id) => Objects.TryGetValue(id, out var o) && (string)o.Attribute("markDelete") == "true" ? o : null;
 
         /// <summary>The access entries that hold for an object: its own; one that has none inherits its folder's.</summary>
         List<XElement> Acl(long id)

@@ -147,19 +147,9 @@ namespace DocServer
         IEnumerable<XElement> Mails() => Objects.Values.Where(o => o.Name == "RDDocument" && (string)o.Attribute("mailCode") != null && (string)o.Attribute("markDelete") != "true");
 
         /// <summary>What the session's user may see: nothing inside another user's personal folder.</summary>
-        bool Visible(Session s, XElement o)
-        {
-            for (var p = Obj(Parent(o)); p != null; p = Obj(Parent(p)))
-                if (p.Attribute("uId") != null && (string)p.Attribute("uId") != (string)s.User.Attribute("uId")) return false;
-            return true;
-        }
+        bool Visible(Session s, XElement o) => !Ancestors(o).Any(p => p.Attribute("uId") != null && (string)p.Attribute("uId") != (string)s.User.Attribute("uId"));
 
-        bool UnderPersonal(Session s, XElement o)
-        {
-            for (var p = Obj(Parent(o)); p != null; p = Obj(Parent(p)))
-                if (Id(p) == PersonalFolder(s.User)) return true;
-            return false;
-        }
+        bool UnderPersonal(Session s, XElement o) => Ancestors(o).Any(p => Id(p) == PersonalFolder(s.User));
 
         object NewMail(Session s, Args a, string delegateStatus)
         {

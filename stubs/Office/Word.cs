@@ -219,7 +219,7 @@ namespace Microsoft.Office.StandIn.Word
             this.app = app;
             FullName = path;
             var content = File.ReadAllText(path);
-            for (int nl; content.StartsWith("property:") && (nl = content.IndexOf('\n')) > 0 && Properties.Read(content.Substring(0, nl).TrimEnd('\r'));)
+            for (int nl; (nl = content.IndexOf('\n')) > 0 && Properties.Read(content.Substring(0, nl).TrimEnd('\r'));)
                 content = content.Substring(nl + 1);
             Text = content;
             ReadOnly = (File.GetAttributes(path) & FileAttributes.ReadOnly) != 0;
