@@ -136,7 +136,7 @@ namespace DocServer
                     if (a.S("password") != a.S("cpassword")) return Error("The passwords do not match.");
                     Set(s.User, "password", a.S("password"));
                 }
-                foreach (var n in new[] { "acting", "actingFrom", "actingTo", "signImage" }) Set(s.User, n, a.S(n));
+                foreach (var n in new[] { "acting", "actingFrom", "actingTo", "signImage" }) if (a.S(n) != "") Set(s.User, n, a.S(n));
                 return Public(s.User);
             };
             methods["GetOrganizationById"] = (s, a) => (long)seed.Element("RDOrganization").Attribute("oId") == a.L("oId") ? new XElement(seed.Element("RDOrganization")) : Error("Organisation not found.");
@@ -208,7 +208,14 @@ namespace DocServer
                 Set(o, "isInherit", "false");
                 return Copy(o);
             };
-            methods["Purge"] = (s, a) => Trashed(a.L("sId")) != null && Objects.Remove(a.L("sId")) ? "" : "The object is not in the trash.";
+            methods["Purge"] = (s, a) =>
+            {
+                if (Trashed(a.L("sId")) == null) return "The object is not in the trash.";
+                var gone = new List<long> { a.L("sId") };
+                for (int i = 0; i < gone.Count; i++) gone.AddRange(Objects.Values.Where(o => Parent(o) == gone[i]).Select(Id));
+                gone.ForEach(id => Objects.Remove(id));
+                return "";
+            };
             methods["Restore"] = (s, a) =>
             {
                 if (!(Trashed(a.L("sId")) is XElement o)) return "The object is not in the trash.";
