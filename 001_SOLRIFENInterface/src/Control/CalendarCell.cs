@@ -12,7 +12,7 @@ namespace SOLRIFEN.Interface.Control
         /// </summary>
         public CalendarCell() : base()
         {
-            // "d" is the short date pattern, so the cell and the picker show dates the same way.
+            // "d" is the short date pattern, the one the picker shows as well.
             this.Style.Format = "d";
         }
 
@@ -27,10 +27,10 @@ namespace SOLRIFEN.Interface.Control
                 CalendarEditingControl ctl = DataGridView.EditingControl as CalendarEditingControl;
 
                 ctl.Format = DateTimePickerFormat.Custom;
-                ctl.CustomFormat = this.Style.Format;
+                ctl.CustomFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
                 // Keeps the real format so OnValueChanged can restore it after the blank " "
                 // format has been shown.
-                ctl.CustomFormValue = this.Style.Format;
+                ctl.CustomFormValue = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
                 ctl.OnClearEvent += new CalendarEditingControl.OnClear(Ctl_OnClearEvent);
 
                 // An empty cell still needs some date in the picker, so it gets the current time
@@ -44,7 +44,7 @@ namespace SOLRIFEN.Interface.Control
                 {
                     try
                     {
-                        ctl.CustomFormat = this.Style.Format;
+                        ctl.CustomFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
                         ctl.Value = Convert.ToDateTime(this.Value);
                     }
                     catch (Exception ex)
@@ -70,6 +70,14 @@ namespace SOLRIFEN.Interface.Control
         private void Ctl_OnClearEvent()
         {
             this.Value = "";
+        }
+
+        public override void DetachEditingControl()
+        {
+            CalendarEditingControl ctl = DataGridView?.EditingControl as CalendarEditingControl;
+            if (ctl != null)
+                ctl.OnClearEvent -= new CalendarEditingControl.OnClear(Ctl_OnClearEvent);
+            base.DetachEditingControl();
         }
 
         public override Type EditType
