@@ -47,7 +47,7 @@ namespace SOLRIFEN.Interface
         {
             try
             {
-                using(RegistryKey key = Registry.CurrentUser.OpenSubKey(regkey))
+                using(RegistryKey key = Registry.CurrentUser.OpenSubKey(regkey, true))
                 {
                     if(key != null)
                     {
