@@ -216,6 +216,13 @@ namespace CsParts.Tests
             Answer("Discard");
             Assert.DoesNotContain(book, Excel.Books);
             Assert.False(Server2().Srv.GetDocumentById(4).isCheckedOut);
+
+            // Upload refuses a final workbook, so it stays open
+            File.WriteAllLines(Working("Sums.xlsx"), new[] { "[Sheet1]", "A1=Total" });
+            var sums = (ExcelWorkbook)Excel.Workbooks.Open(Working("Sums.xlsx"));
+            sums.Final = true;
+            Answering(f => { if (f is frmPrompt) ButtonOf(f, "Upload").PerformClick(); else f.Close(); return true; }, () => sums.Close());
+            Assert.Contains(sums, Excel.Books);
         }
 
         [Fact]

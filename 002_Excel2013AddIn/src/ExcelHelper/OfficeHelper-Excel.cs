@@ -1119,10 +1119,19 @@ namespace ExcelHelper
             else
             {
                 doc = null;
+                bool opened = false;
                 Thread thread = new Thread(delegate ()
                 {
-                    Thread.Sleep(wait);
-                    application.Workbooks.Open(newName); 
+                    try
+                    {
+                        Thread.Sleep(wait);
+                        application.Workbooks.Open(newName);
+                        opened = true;
+                    }
+                    catch (Exception ex)
+                    {
+                        Helper.write_log(ex.ToString());
+                    }
 
                 });
                 thread.SetApartmentState(ApartmentState.STA);
@@ -1130,7 +1139,8 @@ namespace ExcelHelper
                 thread.Join();
                 try
                 {
-                    doc = application.Workbooks[application.Workbooks.Count];
+                    if (opened)
+                        doc = application.Workbooks[application.Workbooks.Count];
                 }
                 catch
                 {
@@ -1502,12 +1512,13 @@ namespace ExcelHelper
                 else if (ret == "Upload")
                 {
                     //As Upload as a New Document
+                    UploadObject previousUpload = currentUpload;
                     btnUpload_Click(doc, application.Workbooks, "Upload to eSOLRIFEN", true);
                     // Pumps messages until the non-modal upload form closes, so that
                     // Handle_UploadClose has filled currentUpload.result before it is read below.
                     while (promptUpload != null && promptUpload.IsOpened)
                         Application.DoEvents();
-                    string file = currentUpload.result;
+                    string file = currentUpload == previousUpload ? string.Empty : currentUpload.result;
                     if (string.IsNullOrEmpty(file))
                         result = false;
                     else
