@@ -17,6 +17,8 @@ namespace Microsoft.Office.Core
         /// <summary>
         /// DispId 0 makes this the default member. The index is marshalled as a VARIANT.
         /// </summary>
+        void _VtblGap1_1();
+
         [DispId(0)]
         DocumentProperty this[
             [MarshalAs(UnmanagedType.Struct), In] object Index
@@ -27,6 +29,8 @@ namespace Microsoft.Office.Core
             [MethodImpl(MethodImplOptions.InternalCall)]
             get;
         }
+
+        void _VtblGap2_1();
 
         /// <summary>
         /// LCIDConversion(5) makes the runtime append the locale ID after the five declared
