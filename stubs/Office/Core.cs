@@ -87,6 +87,10 @@ namespace Microsoft.Office.StandIn
         }
 
         internal void Remove(Property p) => items.Remove(p);
+
+        // Placeholders for the COM slots the interface leaves out; nothing calls them.
+        public void _VtblGap1_1() { }
+        public void _VtblGap2_1() { }
     }
 
     public class Property : DocumentProperty
@@ -96,5 +100,6 @@ namespace Microsoft.Office.StandIn
         public void Delete() => owner.Remove(this);
         public object Value { get; set; }
         public string Name { get; set; }
+        public void _VtblGap1_1() { }
     }
 }

@@ -18,18 +18,20 @@ namespace Microsoft.Office.Core
     public interface DocumentProperty
     {
         /// <summary>
-        /// The Delete, Value and Name members keep the vtable order of the COM interface;
-        /// reordering or adding members ahead of them calls the wrong slots.
+        /// The gap placeholder (Parent slot) and the Delete, Name and Value members keep the
+        /// vtable order of the COM interface; reordering or adding members ahead of them calls
+        /// the wrong slots.
         /// </summary>
+        void _VtblGap1_1();
         [MethodImpl(MethodImplOptions.InternalCall)]
         void Delete();
+        [DispId(3)]
+        string Name { [return: MarshalAs(UnmanagedType.BStr)] [MethodImpl(MethodImplOptions.InternalCall)] [LCIDConversion(0)] get; [param: In] [param: MarshalAs(UnmanagedType.BStr)] [MethodImpl(MethodImplOptions.InternalCall)] [LCIDConversion(0)] set; }
         /// <summary>
         /// DispId 0 makes Value the default member, which late-bound callers use.
         /// </summary>
         [DispId(0)]
         object Value { [return: MarshalAs(UnmanagedType.Struct)] [MethodImpl(MethodImplOptions.InternalCall)] [LCIDConversion(0)] get; [param: In] [param: MarshalAs(UnmanagedType.Struct)] [MethodImpl(MethodImplOptions.InternalCall)] [LCIDConversion(0)] set; }
-        [DispId(3)]
-        string Name { [return: MarshalAs(UnmanagedType.BStr)] [MethodImpl(MethodImplOptions.InternalCall)] [LCIDConversion(0)] get; [param: In] [param: MarshalAs(UnmanagedType.BStr)] [MethodImpl(MethodImplOptions.InternalCall)] [LCIDConversion(0)] set; }
 
     }
 
@@ -41,14 +43,13 @@ namespace Microsoft.Office.Core
     public interface DocumentProperties : IEnumerable
     {
         /// <summary>
-        /// The enumerator is marshalled from COM IEnumVARIANT, so foreach works over the
-        /// properties.
+        /// The gap placeholders stand for the Parent and Count slots, so the indexer, Add and
+        /// GetEnumerator keep the vtable order of the COM interface.
         /// </summary>
-        [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
-        [MethodImpl(MethodImplOptions.InternalCall)]
-        new IEnumerator GetEnumerator();
+        void _VtblGap1_1();
         [DispId(0)]
         DocumentProperty this[[In] [MarshalAs(UnmanagedType.Struct)] object Index] { [return: MarshalAs(UnmanagedType.Interface)] [MethodImpl(MethodImplOptions.InternalCall)] [LCIDConversion(1)] get; }
+        void _VtblGap2_1();
 
         /// <summary>
         /// LinkToContent is required; Type is one of the MsoDocProperties values below and Value
@@ -58,6 +59,13 @@ namespace Microsoft.Office.Core
         [MethodImpl(MethodImplOptions.InternalCall)]
         [LCIDConversion(5)]
         DocumentProperty Add([In] [MarshalAs(UnmanagedType.BStr)] string Name, [In] bool LinkToContent, [In] [Optional] [MarshalAs(UnmanagedType.Struct)] object Type, [In] [Optional] [MarshalAs(UnmanagedType.Struct)] object Value, [In] [Optional] [MarshalAs(UnmanagedType.Struct)] object LinkSource);
+        /// <summary>
+        /// The enumerator is marshalled from COM IEnumVARIANT, so foreach works over the
+        /// properties.
+        /// </summary>
+        [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType = "System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
+        [MethodImpl(MethodImplOptions.InternalCall)]
+        new IEnumerator GetEnumerator();
     }
 
     /// <summary>
