@@ -234,6 +234,12 @@ namespace CsParts.Tests
             var server = new SOLRIFENServer();
             server.Connect(false);
             Assert.False(server.Srv.GetDocumentById(3).isCheckedOut);
+
+            // Upload refuses a final document, so it stays open
+            var letter = FromTemplate();
+            letter.Final = true;
+            Answering(f => { if (f is frmPrompt) ButtonOf(f, "Upload").PerformClick(); else f.Close(); return true; }, () => letter.Close());
+            Assert.Contains(letter, Word.Docs);
         }
 
         [Fact]

@@ -308,7 +308,7 @@ namespace WordHelper
                     isEditMode = true;
                 }
                 
-                if (fileID == "")
+                if (String.IsNullOrEmpty(fileID))
                 {
                     MessageBox.Show("Support eSOLRIFEN document only", "eSOLRIFEN");
                     return "";
@@ -925,11 +925,12 @@ namespace WordHelper
             catch(Exception ee)
             {
                 Helper.write_log(ee.ToString());
+                doc.Final = Final;
+                return;
             }
 
             doc.Final = Final;
-            // Saved is forced true even when the save failed and was only logged, so Word won't
-            // prompt for it.
+            // Saved is set true after a successful save, so Word won't prompt for it.
             doc.Saved = true;
         }
 
@@ -1368,12 +1369,13 @@ namespace WordHelper
                 {
                     // cantClose is true so Handle_UploadClose does not close the document itself;
                     // the close already under way does that.
+                    var previousUpload = currentUpload;
                     btnUpload_Click(doc, "Upload to eSOLRIFEN", true);
                     // The upload window is modeless, so messages are pumped here until it closes.
                     // Handle_UploadClose fills currentUpload.result before that happens.
                     while (promptUpload is { IsOpened: true })
                         System.Windows.Forms.Application.DoEvents();
-                    var path = currentUpload.result;
+                    var path = currentUpload == previousUpload ? String.Empty : currentUpload.result;
                     Helper.write_log("Inside Upload, result = " + path);
 
                     // An empty result means the upload was cancelled or failed, so the document
