@@ -18,7 +18,7 @@ namespace DocServer
 
         void RegisterData()
         {
-            // ---- C6 index cards, properties and lookups ----
+            // ---- index cards, properties and lookups ----
             methods["GetIndexCardById"] = (s, a) => Seeded("IndexCards", "iId", a.L("iId")) is XElement c ? new XElement(c) : Error("Index card not found.");
             methods["GetAllIndexCards"] = (s, a) => List("IndexCards", seed.Element("IndexCards").Elements());
             methods["UpdateProps"] = (s, a) =>
@@ -81,7 +81,7 @@ namespace DocServer
                 return "";
             };
 
-            // ---- C7 workflows and inbox ----
+            // ---- workflows and inbox ----
             methods["GetInbox"] = (s, a) => List("Inbox", Page(Tasks(s), a.L("offset"), a.L("length"), a.S("sortField"), a.B("sortAsc")));
             methods["GetInboxCount"] = (s, a) => Tasks(s).Count().ToString();
             methods["GetInboxByTaskId"] = (s, a) => Tasks(s).FirstOrDefault(t => (long)t.Attribute("taskId") == a.L("taskId")) is XElement t ? new XElement(t) : Error("Task not found.");
@@ -124,7 +124,7 @@ namespace DocServer
             methods["CreateTaskAttachmentScript"] = (s, a) => Take(a.S("identifier")) is byte[] b
                 ? NewDocument(a.L("wfiId"), a.S("name"), a.S("desc"), a.S("propsText") == "" ? null : XElement.Parse(a.S("propsText")), b, null) : Error("Unknown upload.");
 
-            // ---- C8 users, roles and organisation ----
+            // ---- users, roles and organisation ----
             methods["GetUsers"] = (s, a) => List("Users", Page(seed.Element("Users").Elements().Select(Public), a.L("start"), a.L("count"), "objName", true));
             methods["GetUserById"] = (s, a) => FindUserById(a.L("uId")) is XElement u ? Public(u) : Error("User not found.");
             methods["SearchUsersByName"] = (s, a) => FindUser(a.S("name")) is XElement u ? Public(u) : Error("User not found.");
@@ -173,7 +173,7 @@ namespace DocServer
                 return "";
             };
 
-            // ---- C9 permissions and the trash ----
+            // ---- permissions and the trash ----
             methods["GetAllPermissionLevel"] = (s, a) => List("PermissionLevels", seed.Element("PermissionLevels").Elements());
             methods["GetAllACL"] = (s, a) => Obj(a.L("sId")) == null ? Error("Object not found.") : new XElement("ACL", Acl(a.L("sId")).Select(e => new XElement(e)));
             methods["AddACLV2"] = (s, a) =>
@@ -223,7 +223,7 @@ namespace DocServer
                 return "";
             };
 
-            // ---- C10 comments, relations and attachments ----
+            // ---- comments, relations and attachments ----
             methods["GetComments"] = (s, a) => new XElement("Comments", comments.Where(c => (long)c.Attribute("parentId") == a.L("sId")).Select(c => new XElement(c)));
             methods["GetDeltaComments"] = (s, a) => new XElement("Comments", comments.Where(c => (long)c.Attribute("parentId") == a.L("sId") && (long)c.Attribute("comId") > a.L("comId")).Select(c => new XElement(c)));
             methods["AddComment"] = (s, a) =>

@@ -11,7 +11,7 @@ namespace DocServer
     {
         void Register()
         {
-            // ---- C1 log-in and session ----
+            // ---- log-in and session ----
             methods["LoginWithNewPassword"] = (s, a) => Login(s, a.S("username"), a.S("password"), a.L("domain"));
             methods["LoginWithDetail"] = (s, a) => new[] { new XElement("Msg", Login(s, a.S("username"), a.S("password"), a.L("domain"))), new XElement("NotificationMsg", "") };
             methods["GetAllDomains"] = (s, a) =>
@@ -34,7 +34,7 @@ namespace DocServer
                 Public(s.User), new XElement(seed.Element("RDOrganization")),
                 new XElement("RootFolder", Area("RootFolder")), new XElement("WorkflowFolder", Area("WorkflowFolder")), new XElement("SystemFolder", Area("SystemFolder")));
 
-            // ---- C2 folders ----
+            // ---- folders ----
             methods["GetFolderById"] = (s, a) => Obj(a.L("fId")) is XElement f && f.Name == "RDFolder" ? Copy(f) : Error("Folder not found.");
             methods["GetSecuObjectById"] = (s, a) => Obj(a.L("sId")) is XElement o ? Copy(o) : Error("Object not found.");
             methods["GetFolderByPath"] = (s, a) =>
@@ -82,7 +82,7 @@ namespace DocServer
             methods["IsProtectedFolderUnlock"] = (s, a) => !Locked(s, a.L("fId"));
             methods["GetRecentAccessFolder"] = (s, a) => Recent(s, "RDFolder");
 
-            // ---- C3 documents and queries ----
+            // ---- documents and queries ----
             methods["GetDocumentById"] = (s, a) =>
             {
                 if (!(Obj(a.L("dId")) is XElement d) || d.Name != "RDDocument") return Error("Document not found.");
@@ -150,7 +150,7 @@ namespace DocServer
                 return Copy(d);
             };
 
-            // ---- C4 versions ----
+            // ---- versions ----
             methods["GetVersionHistory"] = (s, a) => List("Versions", Versions.Values.Where(v => Parent(v) == a.L("dId")).OrderByDescending(Id));
             methods["GetVersion"] = (s, a) => Obj(a.L("dId")) is XElement d && CurrentVersion(d) is XElement v ? Copy(v) : Error("Document not found.");
             methods["GetVersionById"] = (s, a) => Versions.TryGetValue(a.L("vId"), out var v) ? Copy(v) : Error("Version not found.");
@@ -169,7 +169,7 @@ namespace DocServer
                 return "";
             };
 
-            // ---- C5 uploads: in one call, in chunks, through the temp folder ----
+            // ---- uploads: in one call, in chunks, through the temp folder ----
             methods["CreateDocument"] = (s, a) => NewDocument(a.L("parentFid"), a.S("name"), a.S("desc"), a.X("props"), a.Bytes("content"), null);
             methods["CreateDocumentWithOutLink"] = methods["CreateDocument"];
             methods["CreateDocumentWithPreview"] = (s, a) => NewDocument(a.L("parentFid"), a.S("name"), a.S("desc"), a.X("props"), a.Bytes("content"), a.Bytes("previewContent"));

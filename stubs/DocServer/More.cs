@@ -25,7 +25,7 @@ namespace DocServer
 
         void RegisterMore()
         {
-            // ---- C11 sharing ----
+            // ---- sharing ----
             methods["CreateFolderShare"] = (s, a) =>
             {
                 if (!(Obj(a.L("fId")) is XElement f) || f.Name != "RDFolder") return "Folder not found.";
@@ -72,16 +72,16 @@ namespace DocServer
                 return "";
             };
 
-            // ---- C12 account and quota ----
+            // ---- account and quota ----
             methods["GetAccount"] = (s, a) => new XElement(seed.Element("RDAccount"));
             methods["GetSchemaOfAccount"] = (s, a) => (long)seed.Element("RDAccount").Attribute("id") == a.L("aId") ? new XElement(seed.Element("RDAccountSchema")) : Error("Account not found.");
             methods["GetQuotaSchemaById"] = (s, a) => Seeded("QuotaSchemas", "qsId", a.L("qsId")) is XElement q ? new XElement(q) : Error("Quota schema not found.");
 
-            // ---- C13 audit log ----
+            // ---- audit log ----
             methods["GetChangeLogOfFolder"] = (s, a) => new XElement("AuditLogs", auditLog.Where(l =>
                 ((long)l.Attribute("oFid") == a.L("fId") || (long)l.Attribute("nFid") == a.L("fId")) && DateTime.Parse((string)l.Attribute("createDate")) >= DateTime.Parse(a.S("since"))).Select(l => new XElement(l)));
 
-            // ---- C14 mail capture and extraction ----
+            // ---- mail capture and extraction ----
             methods["CreateEmailV2"] = (s, a) => NewMail(s, a, "");
             methods["CreateEmailDelegate"] = (s, a) => NewMail(s, a, "delegate");
             methods["UpdateMail"] = (s, a) =>
@@ -112,7 +112,7 @@ namespace DocServer
             methods["ExtractDataFromTempFolder"] = (s, a) => Take(a.S("identifier")) is byte[] b && Obj(a.L("fId")) is XElement f
                 ? Extract(s, f, Encoding.UTF8.GetString(b)) : Error("Unknown upload.");
 
-            // ---- C15 logs, viewer message, preview token ----
+            // ---- logs, viewer message, preview token ----
             methods["SubmitLog"] = (s, a) => { SubmittedLogs.Add(a.S("identify") + ": " + a.S("msg")); return ""; };
             methods["GetViewerMessage"] = (s, a) => Obj(a.L("sId")) is XElement d && (string)d.Attribute("isCheckedOut") == "true" ? "Checked out by " + (string)d.Attribute("checkOutBy") : "";
             methods["GetVersionPreviewToken"] = (s, a) => Versions.ContainsKey(a.L("vId")) ? Guid.NewGuid().ToString("N") : "";

@@ -62,7 +62,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E1_TheRibbonLoadsAndItsButtonsFollowTheWorkbook()
+        public void TheRibbonLoadsAndItsButtonsFollowTheWorkbook()
         {
             Assert.Equal(8, session.Value.Ribbons.Single().Tabs.Single().Groups.Single().Items.Count);
             Local("Sums.xlsx", "[Sheet1]", "A1=1");
@@ -72,7 +72,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E2_CreateFromTemplateOpensANewWorkbookForTheChosenFolder()
+        public void CreateFromTemplateOpensANewWorkbookForTheChosenFolder()
         {
             Click("Create from Template");
             var form = Shown<frmCheckOut>();
@@ -98,7 +98,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E3_CheckOutOpensTheWorkbookWithItsIds()
+        public void CheckOutOpensTheWorkbookWithItsIds()
         {
             var book = CheckOutBudget();
             Assert.Equal("Budget of project Alpha", Cell(book, "A1"));
@@ -108,7 +108,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E4_CheckInStoresANewVersionAndClosesTheWorkbook()
+        public void CheckInStoresANewVersionAndClosesTheWorkbook()
         {
             var book = CheckOutBudget();
             book.Active.Cells[(2, 1)] = "120";
@@ -122,7 +122,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E5_SaveAsStoresANewWorkbookWithANewNumber()
+        public void SaveAsStoresANewWorkbookWithANewNumber()
         {
             var book = CheckOutBudget();
             Click("Save As");
@@ -136,7 +136,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E6_UploadStoresTheNewWorkbookInItsFolderAndClosesIt()
+        public void UploadStoresTheNewWorkbookInItsFolderAndClosesIt()
         {
             var book = Local("Sums.xlsx", "[Sheet1]", "A1=Total", "A2=[DOCNO]");
             Click("Upload to eSOLRIFEN");
@@ -160,7 +160,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E7_DocNoAppendsTheNumberToTheActiveCellAndDrawsOneQrCode()
+        public void DocNoAppendsTheNumberToTheActiveCellAndDrawsOneQrCode()
         {
             var book = Local("Sums.xlsx", "[Sheet1]", "A1=Total", "B2=No: ");
             book.Active.Range["B2", null].Select();
@@ -174,7 +174,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E8_SetupLogsIn()
+        public void SetupLogsIn()
         {
             using (var setting = new frmSetting(new SOLRIFENServer()))
             {
@@ -195,7 +195,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E9_AWorkbookFromTheWorkingFolderGetsItsPropertiesWhenItsWindowComesUp()
+        public void AWorkbookFromTheWorkingFolderGetsItsPropertiesWhenItsWindowComesUp()
         {
             var path = Working("Budget.xlsx");
             File.WriteAllLines(path, new[] { "[Sheet1]", "A1=Budget of project Alpha" });
@@ -207,7 +207,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E10_TheClosePromptCancelsOrDiscards()
+        public void TheClosePromptCancelsOrDiscards()
         {
             var book = CheckOutBudget();
             void Answer(string action) => Answering(f => { if (!(f is frmPrompt)) return false; ButtonOf(f, action).PerformClick(); return true; }, () => book.Close());
@@ -226,7 +226,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E11_ExcelLinkRepointsALinkToAServerDocument()
+        public void ExcelLinkRepointsALinkToAServerDocument()
         {
             var other = Path.Combine(Home, "Other.xlsx");
             var book = CheckOutBudget();
@@ -244,7 +244,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void E12_LinksToUploadedWorkbooksArePointedAtTheServerOnCheckIn()
+        public void LinksToUploadedWorkbooksArePointedAtTheServerOnCheckIn()
         {
             var other = Local("Other.xlsx", "[Sheet1]", "A1=42");
             Click("Upload to eSOLRIFEN");

@@ -68,7 +68,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W1_TheRibbonLoadsAndItsButtonsFollowTheDocument()
+        public void TheRibbonLoadsAndItsButtonsFollowTheDocument()
         {
             Assert.Equal(new[] { true, true, false, false, false, false }, States());
             Local("Memo.docx", "A memo");
@@ -78,7 +78,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W2_CreateFromTemplateOpensANewDocumentForTheChosenFolder()
+        public void CreateFromTemplateOpensANewDocumentForTheChosenFolder()
         {
             var doc = FromTemplate();
             Assert.Equal("Dear reader,", doc.Text);
@@ -89,7 +89,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W3_CheckOutOpensTheDocumentWithItsNumber()
+        public void CheckOutOpensTheDocumentWithItsNumber()
         {
             var doc = CheckOutPlan();
             Assert.Equal("Plan of project Alpha", doc.Text);
@@ -102,7 +102,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W4_CheckInStoresANewVersionAndClosesTheWorkingCopy()
+        public void CheckInStoresANewVersionAndClosesTheWorkingCopy()
         {
             var doc = CheckOutPlan();
             doc.Text = "Plan of project Alpha, revised";
@@ -119,7 +119,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W5_SaveAsStoresANewDocumentWithANewNumber()
+        public void SaveAsStoresANewDocumentWithANewNumber()
         {
             var doc = CheckOutPlan();
             Click("Save As");
@@ -136,7 +136,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W6_UploadStoresTheNewDocumentInItsFolderAndClosesIt()
+        public void UploadStoresTheNewDocumentInItsFolderAndClosesIt()
         {
             var doc = FromTemplate();
             doc.Text = "Dear reader, [DOCNO]";
@@ -154,7 +154,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W7_DocNoTypesTheNumberAndDrawsOneQrCode()
+        public void DocNoTypesTheNumberAndDrawsOneQrCode()
         {
             var doc = Local("Memo.docx", "A memo");
             Click("Doc. No.");
@@ -171,7 +171,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W8_SetupLogsIn()
+        public void SetupLogsIn()
         {
             LoginClassReset();
             Answering(f =>
@@ -200,7 +200,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W9_ADocumentFromTheWorkingFolderGetsItsPropertiesWhenItComesUp()
+        public void ADocumentFromTheWorkingFolderGetsItsPropertiesWhenItComesUp()
         {
             var path = Working("Plan by hand.docx");
             File.WriteAllText(path, "Plan of project Alpha");
@@ -223,7 +223,7 @@ namespace CsParts.Tests
         }
 
         [Fact]
-        public void W10_TheClosePromptCancelsOrDiscards()
+        public void TheClosePromptCancelsOrDiscards()
         {
             var doc = CheckOutPlan();
             string Answer(string action) => string.Join(",", Answering(f => { if (!(f is frmPrompt)) return false; ButtonOf(f, action).PerformClick(); return true; }, () => doc.Close()));

@@ -1,7 +1,7 @@
 Imports System.Xml
 
 ''' <summary>
-''' C3: documents and queries; C4: versions and downloads, through RDServer against the stand-in.
+''' Documents and queries; versions and downloads, through RDServer against the stand-in.
 ''' </summary>
 Public Class DocumentTests
     Inherits WithServer

@@ -1,5 +1,5 @@
 ''' <summary>
-''' C2: folders, through RDServer and RDFolder against the stand-in.
+''' Folders, through RDServer and RDFolder against the stand-in.
 ''' </summary>
 Public Class FolderTests
     Inherits WithServer

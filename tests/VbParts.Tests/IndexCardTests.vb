@@ -1,5 +1,5 @@
 ''' <summary>
-''' C6: index cards, properties and lookups, through RDServer against the stand-in.
+''' Index cards, properties and lookups, through RDServer against the stand-in.
 ''' </summary>
 Public Class IndexCardTests
     Inherits WithServer

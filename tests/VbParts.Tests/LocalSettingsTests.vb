@@ -1,5 +1,5 @@
 ''' <summary>
-''' C16: local settings and saved credentials on this machine.
+''' Local settings and saved credentials on this machine.
 ''' </summary>
 Public Class LocalSettingsTests
 

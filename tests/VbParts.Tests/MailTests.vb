@@ -1,5 +1,5 @@
 ''' <summary>
-''' C14: mail capture and extraction, through RDServer against the stand-in.
+''' Mail capture and extraction, through RDServer against the stand-in.
 ''' </summary>
 Public Class MailTests
     Inherits WithServer

@@ -1,5 +1,5 @@
 ''' <summary>
-''' C9: permissions, delete, purge and restore; C10: comments, relations and attachments, through
+''' Permissions, delete, purge and restore; comments, relations and attachments, through
 ''' RDServer against the stand-in.
 ''' </summary>
 Public Class PermissionTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' C1: log-in and the session, through RDServer against the stand-in.
+''' Log-in and the session, through RDServer against the stand-in.
 ''' </summary>
 Public Class SessionTests
     Inherits WithServer

@@ -1,5 +1,5 @@
 ''' <summary>
-''' C11: sharing; C12: account and quota; C13: audit log; C15: logs, viewer message and preview
+''' Sharing; account and quota; audit log; logs, viewer message and preview
 ''' token, through RDServer against the stand-in.
 ''' </summary>
 Public Class SharingTests

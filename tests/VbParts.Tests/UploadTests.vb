@@ -1,5 +1,5 @@
 ''' <summary>
-''' C5: uploads, in one call, in chunks and through the temp folder, through RDServer and
+''' Uploads, in one call, in chunks and through the temp folder, through RDServer and
 ''' RDDocument against the stand-in.
 ''' </summary>
 Public Class UploadTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' C8: users, roles and organisation, through RDServer against the stand-in.
+''' Users, roles and organisation, through RDServer against the stand-in.
 ''' </summary>
 Public Class UserTests
     Inherits WithServer

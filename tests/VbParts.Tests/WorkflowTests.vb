@@ -1,5 +1,5 @@
 ''' <summary>
-''' C7: workflows and the inbox, through RDServer against the stand-in.
+''' Workflows and the inbox, through RDServer against the stand-in.
 ''' </summary>
 Public Class WorkflowTests
     Inherits WithServer
