@@ -113,8 +113,8 @@ namespace ExcelHelper
                     }
                     else
                     {
-                        string docNo;
-                        if (Helper.isCheckOutEdit(doc.FullName, out localFileId, out docNo))
+                        string checkoutVer;
+                        if (Helper.isCheckOutEdit(doc.FullName, out localFileId, out checkoutVer))
                         {
                             Helper.write_log("handleButton:C");
                             btnOpen.Enabled = false;
@@ -305,13 +305,13 @@ namespace ExcelHelper
                     "eSOLRIFEN");
                 return "";
             }
-            var localFileInfo = Helper.GetFileInfo(doc.FullName); long fileId; string docNo;
+            var localFileInfo = Helper.GetFileInfo(doc.FullName); long fileId; string checkoutVer;
             // A checkout recorded in the info file wins over the FileID property, and also
             // provides the version.
-            if (Helper.isCheckOutEdit(localFileInfo, out fileId, out docNo))
+            if (Helper.isCheckOutEdit(localFileInfo, out fileId, out checkoutVer))
             {
                 id = fileId.ToString();
-                version = docNo; isCheckOutEdit = true;
+                version = checkoutVer; isCheckOutEdit = true;
             }
             else if (!string.IsNullOrEmpty(ReadDocumentProperty(doc, Helper.FileIDProperty)))
             {
@@ -527,11 +527,11 @@ namespace ExcelHelper
             string docFolder = "";
             long TmpFolder = 0;
             string fileID = docid ?? "";
-            long inboxfileID = 0;
+            long inboxTaskId = 0;
             string inboxId = "";
             long oldId = 0;
             bool needRefresh = false;
-            string wfDocNo = "";
+            string checkoutVer = "";
             currentUpload = new UploadObject();
             var fileinfo = Helper.GetFileInfo(doc.FullName);
             var version = ReadDocumentProperty(doc, Helper.FileIDProperty);
@@ -546,7 +546,7 @@ namespace ExcelHelper
                 docid = "";
                 needRefresh = true;
             }
-            else if (Helper.isCheckOutEdit(fileinfo, out oldId, out wfDocNo) || !string.IsNullOrWhiteSpace(version))
+            else if (Helper.isCheckOutEdit(fileinfo, out oldId, out checkoutVer) || !string.IsNullOrWhiteSpace(version))
             {
                 if (oldId > 0)
                     fileID = oldId.ToString();
@@ -554,10 +554,10 @@ namespace ExcelHelper
                     fileID = version;
                 needRefresh = true;
             }
-            else if (Helper.isInboxTask(fileinfo, out inboxfileID))
+            else if (Helper.isInboxTask(fileinfo, out inboxTaskId))
             {
-                if (inboxfileID > 0)
-                    inboxId = inboxfileID.ToString();
+                if (inboxTaskId > 0)
+                    inboxId = inboxTaskId.ToString();
                 needRefresh = true;
             }
 
@@ -1441,11 +1441,11 @@ namespace ExcelHelper
             string mode = "normal";
             bool result = true;
             long fileId;
-            string slideId;
+            string checkoutVer;
             LocalFileInfo localFileInfo = Helper.GetFileInfo(doc.FullName);
             if (Helper.isCreateNew(localFileInfo, out fileId))
                 mode = "create";
-            if (Helper.isCheckOutEdit(localFileInfo, out fileId, out slideId))
+            if (Helper.isCheckOutEdit(localFileInfo, out fileId, out checkoutVer))
                 mode = "checkout";
             if (Helper.isInboxTask(localFileInfo, out fileId))
                 mode = "inbox";

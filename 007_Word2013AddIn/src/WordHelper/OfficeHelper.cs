@@ -467,21 +467,20 @@ namespace WordHelper
             String folder = "";
             var folderID = 0L;
             String parentFilter = fileID ?? "";
-            long taskId = 0;
+            long checkoutFileID = 0;
             var inboxId = "";
-            var inboxFolderId = 0L;
+            var inboxTaskId = 0L;
             var need_refresh = false;
             var checkoutVer = "";
 
             currentUpload = new UploadObject();
-            // Despite its name this holds the stored file ID; a non-blank value is treated as
-            // check-out edit mode.
-            var isCheckOutEditMode = ReadDocumentProperty(doc, Helper.FileIDProperty);
+            // A non-blank stored file ID is treated as check-out edit mode.
+            var storedFileID = ReadDocumentProperty(doc, Helper.FileIDProperty);
             var fileInfo = Helper.GetFileInfo(doc.FullName);
             
             // A new document in a folder gets its IDs cleared, so the upload creates a new record
             // in that folder and does not update another.
-            if (Helper.isCreateNew(fileInfo, out folderID) && string.IsNullOrWhiteSpace(isCheckOutEditMode))
+            if (Helper.isCreateNew(fileInfo, out folderID) && string.IsNullOrWhiteSpace(storedFileID))
             {
                 if (folderID > 0)
                     folder = folderID.ToString();
@@ -490,16 +489,16 @@ namespace WordHelper
                 fileID = "";
                 need_refresh = true;
             }
-            else if (Helper.isCheckOutEdit(fileInfo, out taskId, out checkoutVer) || !string.IsNullOrWhiteSpace(isCheckOutEditMode))
+            else if (Helper.isCheckOutEdit(fileInfo, out checkoutFileID, out checkoutVer) || !string.IsNullOrWhiteSpace(storedFileID))
             {
-                if (taskId > 0)
-                    parentFilter = taskId.ToString();
+                if (checkoutFileID > 0)
+                    parentFilter = checkoutFileID.ToString();
                 need_refresh = true;
             }
-            else if (Helper.isInboxTask(fileInfo, out inboxFolderId))
+            else if (Helper.isInboxTask(fileInfo, out inboxTaskId))
             {
-                if (inboxFolderId > 0)
-                    inboxId = inboxFolderId.ToString();
+                if (inboxTaskId > 0)
+                    inboxId = inboxTaskId.ToString();
                 need_refresh = true;
             }
 
@@ -527,7 +526,7 @@ namespace WordHelper
                         // Save As and check-out uploads take a fresh document number: the old
                         // number is replaced in the text and QR code. The old values are kept in
                         // currentUpload so a cancel can restore them.
-                        if (title == "Save As" || !string.IsNullOrEmpty(isCheckOutEditMode))
+                        if (title == "Save As" || !string.IsNullOrEmpty(storedFileID))
                         {
                             //Handle folder changed issue in Checkout mode
                             string oldDocId = GetDocId(doc);
@@ -543,7 +542,7 @@ namespace WordHelper
                             SwapDocID(doc, oldDocId, newDocID);
                             ReplaceDocID(doc, newDocID);
                             ReplaceQRCode(doc, newDocID);
-                            currentUpload.oldFileID = isCheckOutEditMode;
+                            currentUpload.oldFileID = storedFileID;
                             currentUpload.oldDocNo = oldDocId;
                             currentUpload.DocNo = newDocID;
                             WriteDocumentProperty(doc, Helper.DocNoProperty, newDocID);
@@ -570,8 +569,8 @@ namespace WordHelper
                     SOLRIFENProperty property = GetProperty(doc);
                     if (!String.IsNullOrEmpty(parentFilter))
                         property.FileID = parentFilter;
-                    else if (!string.IsNullOrEmpty(isCheckOutEditMode))
-                        property.FileID = isCheckOutEditMode;
+                    else if (!string.IsNullOrEmpty(storedFileID))
+                        property.FileID = storedFileID;
 
                     if (promptUpload == null)
                     {
@@ -600,8 +599,8 @@ namespace WordHelper
                             promptUpload.InitNormalMode(folderID);
 
                         // Update the file id so that win back into window will load the modify file
-                        if (title == "Save As" && !string.IsNullOrWhiteSpace(isCheckOutEditMode))
-                            parentFilter = isCheckOutEditMode;
+                        if (title == "Save As" && !string.IsNullOrWhiteSpace(storedFileID))
+                            parentFilter = storedFileID;
 
                         currentUpload.doc = doc;
                         currentUpload.cantClose = cantClose;
