@@ -197,7 +197,7 @@ namespace CsParts.Tests
         [Fact]
         public void AWorkbookFromTheWorkingFolderGetsItsPropertiesWhenItsWindowComesUp()
         {
-            var path = Working("Budget.xlsx");
+            var path = Working("Budget by hand.xlsx");
             File.WriteAllLines(path, new[] { "[Sheet1]", "A1=Budget of project Alpha" });
             new LocalFileInfo { FileType = "d", Id = 3, Version = "1.0", CheckoutTime = DateTime.Now, ModifyTime = DateTime.Now }.Save(Path.ChangeExtension(path, ".txt"));
             var book = (ExcelWorkbook)Excel.Workbooks.Open(path);
