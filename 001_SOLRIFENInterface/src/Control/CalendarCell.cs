@@ -30,7 +30,7 @@ namespace SOLRIFEN.Interface.Control
                 ctl.CustomFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
                 // Keeps the real format so OnValueChanged can restore it after the blank " "
                 // format has been shown.
-                ctl.CustomFormValue = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
+                ctl.CustomFormValue = ctl.CustomFormat;
                 ctl.OnClearEvent += new CalendarEditingControl.OnClear(Ctl_OnClearEvent);
 
                 // An empty cell still needs some date in the picker, so it gets the current time
@@ -44,7 +44,7 @@ namespace SOLRIFEN.Interface.Control
                 {
                     try
                     {
-                        ctl.CustomFormat = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
+                        ctl.CustomFormat = ctl.CustomFormValue;
                         ctl.Value = Convert.ToDateTime(this.Value);
                     }
                     catch (Exception ex)
