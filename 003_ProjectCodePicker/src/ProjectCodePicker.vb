@@ -99,14 +99,15 @@ Public Class ProjectCodePicker
 
 
     Public Sub SetChecked(item As String)
-        ' FindItemWithText matches by prefix and ignores case, so pass a full listed code; it
-        ' returns Nothing when no item matches.
-        Me.ListView1.FindItemWithText(item).Checked = True
+        ' A code with no listed item is ignored.
+        Dim li = FindItem(item)
+        If li IsNot Nothing Then li.Checked = True
         Me.ListView1.Refresh()
     End Sub
 
     Public Function FindItem(item As String) As ListViewItem
-        Return Me.ListView1.FindItemWithText(item)
+        ' The first item whose whole text equals the code, ignoring case, or Nothing.
+        Return Me.ListView1.Items.Cast(Of ListViewItem)().FirstOrDefault(Function(li) String.Equals(li.Text, item, StringComparison.OrdinalIgnoreCase))
     End Function
 
     Public Function GetText() As String

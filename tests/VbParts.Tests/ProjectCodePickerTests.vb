@@ -75,5 +75,10 @@ Public Class ProjectCodePickerTests
         _picker.Text = "A100;N/A"
         Assert.Equal("N/A", _picker.Text)
         Assert.False(_picker.FindItem("A100").Checked)
+
+        ' a code that an earlier listed code starts with
+        _picker.AddItems(New List(Of String) From {"A100", "A10", "N/A"})
+        _picker.SetChecked("A10")
+        Assert.Equal("A10", _picker.Text)
     End Sub
 End Class
