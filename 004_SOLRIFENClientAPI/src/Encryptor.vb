@@ -39,7 +39,7 @@ Public Class Encryptor
         Dim inputByteArray() As Byte
         Dim mstream As New MemoryStream
         vstrTextToBeEncrypted = StripNullCharacters(vstrTextToBeEncrypted)
-        inputByteArray = Encoding.ASCII.GetBytes(vstrTextToBeEncrypted.ToCharArray)
+        inputByteArray = Encoding.UTF8.GetBytes(vstrTextToBeEncrypted.ToCharArray)
 
         Dim leng, lp As Integer
         leng = Len(vstrEncryptionKey)
@@ -97,12 +97,14 @@ Public Class Encryptor
             Dim cs1 As New CryptoStream(ms, des.CreateDecryptor(byKey, IV), CryptoStreamMode.Read)
 
             cs1.Read(returnByteArray, 0, returnByteArray.Length)
-            cs1.FlushFinalBlock()
+            If Not cs1.HasFlushedFinalBlock Then cs1.FlushFinalBlock()
             ms.Close()
             cs1.Close()
         Catch
+            ms.Close()
+            Throw
         End Try
-        Dim rs As String = StripNullCharacters(System.Text.Encoding.ASCII.GetString(returnByteArray))
+        Dim rs As String = StripNullCharacters(System.Text.Encoding.UTF8.GetString(returnByteArray))
         Return rs
     End Function
 

@@ -51,6 +51,7 @@ Public Class LocalSettingsTests
         Dim secret = Encryptor.EncryptString("token-1", "key-a")
         Assert.NotEqual("token-1", secret)
         Assert.Equal("token-1", Encryptor.DecryptString(secret, "key-a"))
-        Assert.NotEqual("token-1", Encryptor.DecryptString(secret, "key-b"))
+        Assert.ThrowsAny(Of Security.Cryptography.CryptographicException)(Function() Encryptor.DecryptString(secret, "key-b"))
+        Assert.Equal("café", Encryptor.DecryptString(Encryptor.EncryptString("café", "key-a"), "key-a"))
     End Sub
 End Class
