@@ -284,8 +284,8 @@ Partial Public Class RDDocument
             ' gives "Sales,East"; a value with no comma gives "".
             Dim s() As String = o.Split(New Char() {","})
             If s.Length > 1 Then
-                ' Replace removes every occurrence of that prefix, not only the leading one.
-                Return o.Replace(s(0) + ",", "")
+                ' Only the leading prefix is removed; later occurrences of it stay.
+                Return o.Substring(s(0).Length + 1)
             End If
             Return ""
         End Get
@@ -339,13 +339,17 @@ Partial Public Class RDDocument
             ' FileShare.ReadWrite lets the file be read while another process still has it open
             ' for writing.
             Dim fs As New IO.FileStream(FilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
-            Dim br As New IO.BinaryReader(fs)
-            ' fs.Length narrows to Integer here, so a file of 2 GB or more raises an
-            ' OverflowException.
-            Dim b() As Byte = br.ReadBytes(fs.Length)
+            Dim b() As Byte
+            Try
+                Dim br As New IO.BinaryReader(fs)
+                ' fs.Length narrows to Integer here, so a file of 2 GB or more raises an
+                ' OverflowException.
+                b = br.ReadBytes(fs.Length)
 
-            br.Close()
-            fs.Close()
+                br.Close()
+            Finally
+                fs.Close()
+            End Try
             Update(b)
         Else
             ' With no file on disk, Nothing is passed in place of the contents.
@@ -372,7 +376,7 @@ Partial Public Class RDDocument
         ' out rather than failing the whole dictionary.
         Try
 
-            If Not String.IsNullOrEmpty(Me.MailSentDate.ToString("yyyy-MM-dd HH:mm:ss")) Then
+            If Me.MailSentDate <> DateTime.MinValue Then
                 mailDic.Add("mailSentDate", Me.MailSentDate.ToString("yyyy-MM-dd HH:mm:ss"))
             End If
         Catch ex As Exception
@@ -394,6 +398,9 @@ Partial Public Class RDDocument
             UploadInternal(FilePath, p, c)
         Else
             Update(Nothing)
+            If Not c Is Nothing Then
+                c("")
+            End If
         End If
 
     End Sub
@@ -485,6 +492,7 @@ Partial Public Class RDDocument
                 ' callback, or is thrown when there is none.
                 result = ex.Message
             Finally
+                fs.Close()
                 ' The stored _c is used here rather than the c argument; Update(p, c) sets it
                 ' before calling in.
                 If Not _c Is Nothing Then

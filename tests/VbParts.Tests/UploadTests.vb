@@ -47,6 +47,13 @@ Public Class UploadTests
             Assert.Equal("", result)
             Assert.Equal(IO.File.ReadAllBytes(doc.FilePath), Download(srv, doc.Id))
         Next
+
+        ' with no file on disk the document is made without content, and that completes too
+        Dim empty = srv.GetFolderById(5).AddNewDocument("Empty.docx")
+        empty.FilePath = IO.Path.Combine(DataFolder, "Empty.docx")
+        Dim told As String = Nothing
+        empty.Update(Nothing, Sub(r) told = r)
+        Assert.Equal("", told)
     End Sub
 
     <Fact>
