@@ -141,9 +141,9 @@ Partial Public Class RDProperties
 
     Protected Sub updateProperty(ByRef srv As RDServer)
         If _modified.Count > 0 Then
-            _sysPropsList = New List(Of RDXmlObject)
             ' The server's reply replaces all merged Props objects with a single one.
             Dim sResult As New RDXmlObject(srv.PropertyObjectsObj.UpdateProps(Id, "", "", toUpdateNode), Me)
+            _sysPropsList = New List(Of RDXmlObject)
             _sysPropsList.Add(sResult)
             ' Pending changes are cleared only after UpdateProps returns.
             _modified.Clear()

@@ -30,6 +30,12 @@ Public Class IndexCardTests
         Dim again = srv.GetDocumentById(3)
         Assert.Equal("Finance", again.Properties(52L))
         Assert.Equal("P-200", again.Properties("Project code"))
+
+        ' a change the server could not take stays readable
+        again.Properties(52L) = "Engineering"
+        Server.Stop()
+        Assert.ThrowsAny(Of Exception)(Sub() again.UpdateProps())
+        Assert.Equal("Engineering", again.Properties(52L))
     End Sub
 
     <Fact>
