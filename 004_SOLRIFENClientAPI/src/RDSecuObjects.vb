@@ -116,6 +116,7 @@ Public Class RDSecuObjects
     Public Function AddACLV2(suId As String, rflId As Long, plId As Long) As RDACL
         Dim node As XmlNode = _srv.HandleResult(_srv.SecuObjectsObj.AddACLV2(Id, suId, rflId, plId))
         Dim acl As New RDACL(_srv, node)
+        _aclList = Nothing
         Return acl
     End Function
 

@@ -13,7 +13,9 @@ Public Class PermissionTests
         Dim entry = beta.AddACLV2("1#2", 0, 100)
         Assert.True(entry.ReadAccess)
         Assert.False(entry.WriteAccess)
+        Assert.Single(beta.GetAllACL())
         beta.AddACLV2("2#80", 0, 101)
+        Assert.Equal(2, beta.GetAllACL().Count)
         Assert.Throws(Of Exception)(Function() beta.AddACLV2("1#99", 0, 100))
 
         Dim alice = LoggedIn("alice", "wonderland")
