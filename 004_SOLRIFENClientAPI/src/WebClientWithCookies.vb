@@ -113,8 +113,9 @@ Public Class WebClientWithCookies
         Me.FilePath = path
         _p = p
         _c = c
+        Dim address As New Uri(url)
         _downloading = True
-        Me.DownloadFileAsync(New Uri(url), Me.FilePath)
+        Me.DownloadFileAsync(address, Me.FilePath)
     End Sub 'StartDownloadAsyn
 
     Private Sub WebClientWithCookies_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles MyBase.DownloadFileCompleted
