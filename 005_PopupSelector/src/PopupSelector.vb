@@ -275,7 +275,7 @@ Public Class PopupSelector
         End If
 
         ' Rows.Count includes the filter row.
-        If (_dt.Rows.Count < _count) Then
+        If (_dt.Rows.Count - 1 < _count) Then
             btnNext.Enabled = False
         Else
             btnNext.Enabled = True

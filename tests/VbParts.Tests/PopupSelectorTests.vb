@@ -31,6 +31,10 @@ Public Class PopupSelectorTests
             Press(f, "btnNext")
             Assert.Equal({"P-300", "Q-400"}, Codes(f))
             Assert.Equal("Page: 2", f.Controls.Find("lblPage", True).Single().Text)
+            Press(f, "btnNext")
+            Assert.Equal({"Q-500"}, Codes(f))
+            Assert.False(f.Controls.Find("btnNext", True).Single().Enabled)
+            Press(f, "btnPrevious")
             Press(f, "btnPrevious")
             Assert.Equal({"P-100", "P-200"}, Codes(f))
 
