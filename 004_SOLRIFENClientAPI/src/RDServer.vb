@@ -1274,11 +1274,11 @@ Public Class RDServer
         If IO.File.Exists(previewFilePath) Then
             ' ReadWrite sharing lets the preview be read while another process still has it open
             ' for writing. ReadBytes takes an Integer count, so files of 2 GB or more overflow.
-            Dim fs = New IO.FileStream(previewFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
-            Dim objbinaryreader = New IO.BinaryReader(fs)
-            previewImage = objbinaryreader.ReadBytes(fs.Length)
-            objbinaryreader.Close()
-            fs.Close()
+            Using fs = New IO.FileStream(previewFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+                Dim objbinaryreader = New IO.BinaryReader(fs)
+                previewImage = objbinaryreader.ReadBytes(fs.Length)
+                objbinaryreader.Close()
+            End Using
         End If
 
         ' A missing or null preview path leaves previewImage Nothing and completes without a
@@ -1844,11 +1844,11 @@ Public Class RDServer
                 If _doc IsNot Nothing Then
                     Dim preview_arry As Byte() = Nothing
                     If IO.File.Exists(_doc.PreviewFilePath) Then
-                        Dim fs = New IO.FileStream(_doc.PreviewFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
-                        Dim objbinaryreader = New IO.BinaryReader(fs)
-                        preview_arry = objbinaryreader.ReadBytes(fs.Length)
-                        objbinaryreader.Close()
-                        fs.Close()
+                        Using fs = New IO.FileStream(_doc.PreviewFilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
+                            Dim objbinaryreader = New IO.BinaryReader(fs)
+                            preview_arry = objbinaryreader.ReadBytes(fs.Length)
+                            objbinaryreader.Close()
+                        End Using
                     End If
 
                     ' A new document is completed under its parent folder id. An existing document
