@@ -6,7 +6,7 @@ Public Class ProjectCodePicker
     ''' recursing through the ItemChecked events those writes raise.
     ''' </summary>
     Dim refreshing As Boolean = False
-    Dim _finishInit As Boolean = False
+    Dim _addingItems As Boolean = False
     Dim _NAProjectCode As String = "N/A"
     Public _rowIndex As Integer
     Public Property Selects As Dictionary(Of String, Boolean) = New Dictionary(Of String, Boolean)
@@ -24,7 +24,7 @@ Public Class ProjectCodePicker
         Me.Items.Clear()
         _list.Clear()
         Selects.Clear()
-        _finishInit = False
+        _addingItems = False
         refreshing = False
         IsFilter = False
         TextBox1.Text = String.Empty
@@ -43,9 +43,8 @@ Public Class ProjectCodePicker
     End Sub
 
     Private Sub ListView1_ItemChecked(sender As Object, e As ItemCheckedEventArgs) Handles ListView1.ItemChecked
-        ' _finishInit is True only while AddItems fills the list, so the unchecked states it sets
-        ' never reach SelectItem.
-        If _finishInit Then Return
+        ' The unchecked states that AddItems sets never reach SelectItem.
+        If _addingItems Then Return
         If Not refreshing Then
             Try
                 SelectItem(e.Item, e.Item.Checked)
@@ -56,7 +55,7 @@ Public Class ProjectCodePicker
     End Sub
 
     Public Sub AddItems(items As List(Of String))
-        _finishInit = True
+        _addingItems = True
         _list.Clear()
         _list.AddRange(items)
         ListView1.SuspendLayout()
@@ -70,7 +69,7 @@ Public Class ProjectCodePicker
         Next
         ListView1.ResumeLayout()
         TextBox1.Focus()
-        _finishInit = False
+        _addingItems = False
     End Sub
     Public ReadOnly Property List() As List(Of String)
         Get
