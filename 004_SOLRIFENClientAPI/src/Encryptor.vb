@@ -52,8 +52,8 @@ Public Class Encryptor
         End If
 
         byKey = System.Text.Encoding.ASCII.GetBytes(vstrEncryptionKey.ToCharArray)
-        Dim des As New RijndaelManaged
-        Dim cs As New CryptoStream(mstream, des.CreateEncryptor(byKey, IV), CryptoStreamMode.Write)
+        Dim rijndael As New RijndaelManaged
+        Dim cs As New CryptoStream(mstream, rijndael.CreateEncryptor(byKey, IV), CryptoStreamMode.Write)
 
         cs.Write(inputByteArray, 0, inputByteArray.Length)
         cs.FlushFinalBlock()
@@ -75,7 +75,7 @@ Public Class Encryptor
         Dim byKey() As Byte
         Dim IV() As Byte = {&H79, &HF1, &HA, &H1, &H84, &H4A, &HB, &H27, &HFF, &H5B, &H2D, &H4E, &HE, &HD3, &H16, &H3E}
 
-        Dim des As New RijndaelManaged
+        Dim rijndael As New RijndaelManaged
         Dim tmpStr As String = String.Empty
         Dim inputByteArray() As Byte = Convert.FromBase64String(vstrStringToBeDecrypted)
 
@@ -94,7 +94,7 @@ Public Class Encryptor
         Dim returnByteArray(inputByteArray.Length) As Byte
         Dim ms As New MemoryStream(inputByteArray)
         Try
-            Dim cs1 As New CryptoStream(ms, des.CreateDecryptor(byKey, IV), CryptoStreamMode.Read)
+            Dim cs1 As New CryptoStream(ms, rijndael.CreateDecryptor(byKey, IV), CryptoStreamMode.Read)
 
             cs1.Read(returnByteArray, 0, returnByteArray.Length)
             If Not cs1.HasFlushedFinalBlock Then cs1.FlushFinalBlock()
