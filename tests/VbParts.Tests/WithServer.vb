@@ -1,3 +1,6 @@
+' Under Mono two test classes showing forms on two threads at once can crash the test host, so the classes run one after another, as in CsParts.Tests.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Starts the document server stand-in in-process on a free port for each test, with a data folder
 ''' of its own, and logs in RDServer clients against it.
