@@ -336,20 +336,17 @@ Partial Public Class RDDocument
    
     Public Sub Update()
         If IO.File.Exists(FilePath) Then
+            Dim b() As Byte
             ' FileShare.ReadWrite lets the file be read while another process still has it open
             ' for writing.
-            Dim fs As New IO.FileStream(FilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
-            Dim b() As Byte
-            Try
+            Using fs As New IO.FileStream(FilePath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                 Dim br As New IO.BinaryReader(fs)
                 ' fs.Length narrows to Integer here, so a file of 2 GB or more raises an
                 ' OverflowException.
                 b = br.ReadBytes(fs.Length)
 
                 br.Close()
-            Finally
-                fs.Close()
-            End Try
+            End Using
             Update(b)
         Else
             ' With no file on disk, Nothing is passed in place of the contents.
