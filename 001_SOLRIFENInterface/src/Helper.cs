@@ -1161,7 +1161,6 @@ namespace SOLRIFEN.Interface
             try
             {
                 write_log("Should delete: " + path + " ?");
-                always = true;
 
                 bool SafeEnvironment = false;
 

@@ -1,5 +1,6 @@
 using System;
 using System.IO;
+using System.Text.RegularExpressions;
 using SOLRIFEN.Interface;
 using Xunit;
 
@@ -40,6 +41,29 @@ namespace CsParts.Tests
             Assert.Equal(72, task);
 
             Assert.Null(Helper.GetFileInfo(Path.Combine(Path.GetTempPath(), name + ".docx")));
+        }
+
+        [Fact]
+        public void OnlyAFileInTheWorkingOrTempFolderGoesOnToTheDeleteChecks()
+        {
+            var mine = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), name + ".docx");
+            File.WriteAllText(mine, "x");
+            File.WriteAllText(Doc, "x");
+            try
+            {
+                Helper.DeleteSOLRIFENFile(Doc);
+                Helper.DeleteSOLRIFENFile(mine);
+                var log = File.ReadAllText(Path.Combine(Config.configPath, "log." + DateTime.Now.ToString("yyyyMMdd") + ".txt"));
+                // a file outside those folders is refused before the drive and rights checks
+                bool RefusedAtOnce(string file) => Regex.IsMatch(log, Regex.Escape("Should delete: " + file + " ?") + @"\r?\n[^\n]* - can't delete");
+                Assert.False(RefusedAtOnce(Doc));
+                Assert.True(RefusedAtOnce(mine));
+            }
+            finally
+            {
+                File.Delete(mine);
+                File.Delete(Doc);
+            }
         }
 
         [Fact]
