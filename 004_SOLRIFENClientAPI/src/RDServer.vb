@@ -1398,7 +1398,7 @@ Public Class RDServer
         Dim idx = path.LastIndexOf("\")
         Dim fpath = Left(path, idx)
         Dim pf = GetFolderByPath(fpath)
-        FoldersObj.CreateFolder(pf.Id, pf.IndexCardId, Right(path, path.Length - idx - 1), "", "", False, False, False, "0", "0", True, False, "", "", "")
+        HandleResult(FoldersObj.CreateFolder(pf.Id, pf.IndexCardId, Right(path, path.Length - idx - 1), "", "", False, False, False, "0", "0", True, False, "", "", ""))
         Return ""
     End Function
 

@@ -15,6 +15,7 @@ Public Class FolderTests
         Assert.Equal("Budget.xlsx", alpha.GetChildDocumentByName("Budget.xlsx").Name)
 
         Assert.Equal("", srv.CreateFolderByPath("Projects\Alpha\Drafts\"))
+        Assert.Equal("A folder of that name already exists.", Assert.Throws(Of Exception)(Function() srv.CreateFolderByPath("Projects\Alpha\Drafts")).Message)
         Dim drafts = alpha.GetChildFolderByName("Drafts")
         drafts.moveFolder(5)
         Assert.Equal("Beta", srv.GetFolderById(drafts.Id).GetFolderFullPath().Cast(Of RDFolder)().ElementAt(1).Name)
