@@ -1420,7 +1420,7 @@ Public Class RDServer
     End Function
 
     Public Function GetChangeLogForFolder(f As RDFolder, since As Date) As List(Of RDAuditLog)
-        Dim node = AuditLogsObj.GetChangeLogOfFolder(f.Id, since)
+        Dim node = HandleResult(AuditLogsObj.GetChangeLogOfFolder(f.Id, since))
         Dim result As New List(Of RDAuditLog)
         For Each n As Xml.XmlNode In node.ChildNodes
             Dim a As New RDAuditLog(n, Nothing)

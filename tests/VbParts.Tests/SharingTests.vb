@@ -60,6 +60,7 @@ Public Class SharingTests
         Assert.Equal(New RDAuditLog.EAuditLogEvent() {RDAuditLog.EAuditLogEvent.CreateDocument, RDAuditLog.EAuditLogEvent.UpdateDocument, RDAuditLog.EAuditLogEvent.MoveDocument}, log.Select(Function(l) l.LogType).ToArray())
         Assert.Equal(5L, log.Last().nFid)
         Assert.Empty(srv.GetChangeLogForFolder(alpha, Now.AddMinutes(1)))
+        Assert.Equal("Session expired, please log in again.", Assert.Throws(Of Exception)(Function() New RDServer(Server.Url).GetChangeLogForFolder(alpha, since)).Message)
 
         Assert.Equal("", srv.SubmitLog("desktop", "hello"))
         Assert.Equal({"desktop: hello"}, Server.Store.SubmittedLogs)
